@@ -1,0 +1,61 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RadioButtonPlayerSuche As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonnachTeams As System.Windows.Forms.RadioButton
+    Friend WithEvents ListBoxteamTransfer1 As System.Windows.Forms.ListBox
+    Friend WithEvents TextBoxSuche As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBoxTransferTeams1 As System.Windows.Forms.ComboBox
+    Friend WithEvents ListBoxPlayer As System.Windows.Forms.ListBox
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents MenuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListBoxTeamOF As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxPlayerSuche As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxTeamIndex As System.Windows.Forms.ListBox
+    Friend WithEvents TextBoxOffset As System.Windows.Forms.TextBox
+    Friend WithEvents ListBoxPlayerschreiben2 As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxPlayerschreiben As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxtransferoffset As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxtransferoffset2 As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxTeamShort As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxPlayerIDTransfer As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxTeamID As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxPlayer2 As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxAnzahlTeams As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxAnzahlTeams1 As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxAnzahlPlayer As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxAnzahlPlayer1 As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxSteps As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxSteps1 As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxPlayerID As System.Windows.Forms.ListBox
+    Friend WithEvents TextBoxTeamIndex As System.Windows.Forms.TextBox
+    Friend WithEvents textBoxTeamID As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPfad As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBoxeigenesTeam As System.Windows.Forms.ComboBox
+    Friend WithEvents ListBoxPlayerTeams As System.Windows.Forms.ListBox
+    Friend WithEvents ComboBoxTeams As System.Windows.Forms.ComboBox
+    Friend WithEvents ListBoxMLPlayer As System.Windows.Forms.ListBox
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TextBoxPfadML As System.Windows.Forms.TextBox
+    Friend WithEvents ListBoxMLTeam As System.Windows.Forms.ListBox
+    Friend WithEvents GroupBoxOptionen As System.Windows.Forms.GroupBox
+    Friend WithEvents ReadmeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListBoxOffsetTransfer As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxOffsetAuslesen As System.Windows.Forms.ListBox
+    Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CloseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextBoxNextOffset As System.Windows.Forms.TextBox
+    Friend WithEvents ListBoxOffset As System.Windows.Forms.ListBox
+    Friend WithEvents TextBoxFormel As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonRemove As System.Windows.Forms.Button
+    Friend WithEvents ButtonOverride As System.Windows.Forms.Button
+    Friend WithEvents ButtonAddPLayer As System.Windows.Forms.Button
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LabelMLTFTeam As System.Windows.Forms.Label
+    Friend WithEvents LabelMLTeamLoad As System.Windows.Forms.Label
+
+End Class
