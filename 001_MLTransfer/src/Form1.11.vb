@@ -13,6 +13,7 @@ Partial Public Class Form1
     ''' held, so X6 and Y6 are recomputed even when the marker is only hovered.
     ''' </summary>
     Private Sub Player6_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Player6.MouseMove
+        Static mX, mY As Integer
         ' The player is flagged as edited on any movement over the marker, including a plain hover
         ' with no button pressed. Nothing in this handler ever clears the flag.
         CheckBoxP6.Checked = True

@@ -6,6 +6,8 @@ Partial Public Class Form1
 
     ' Fields
     Private point As New System.Drawing.Point
+    ' Drag anchors of the marker handlers: the grab point recorded on a hover move, read by the drag.
+    Private x, y, p, aj, r, al, xx, yy, MouseX, MouseY, initialX, initialY, ar As Integer
     Private _ListOfLeagues As New List(Of ListOfPlayers)
     Private _ListOfPlayers As New List(Of ListOfPlayers)
 
