@@ -14,6 +14,12 @@ Partial Public Class Form1
             Dim a As Integer
             Dim p As Integer
             Dim searchpos = Application.StartupPath + "\data\RegPOS.txt"
+            ' Mono lays a list out again after every Items.Add, so the long fills below run between
+            ' BeginUpdate and EndUpdate.
+            Dim OpenLists As Object() = {ListBoxRegPOS, ListBoxPlayer, ListBoxPlayer2, ListBoxPlayerSuche, ComboBoxTransferTeams1, ComboBoxeigenesTeam, ListBox1, ListBoxPlayerID, ListBoxPlayerIDTransfer, ListBoxOffset, ListBoxtransferoffset, ListBoxtransferoffset2, ListBoxTeamID}
+            For Each OpenList In OpenLists
+                OpenList.BeginUpdate()
+            Next
             Dim RegPOSPlayer As String
             Dim PlayerName1 As String
             Dim PlayerName2 As String
@@ -359,6 +365,9 @@ Partial Public Class Form1
             '******************************************************************
 
             OriSpie.Close()
+            For Each OpenList In OpenLists
+                OpenList.EndUpdate()
+            Next
             ' This must stay after OriSpie.Close(). The CheckedChanged handler reads the .bak with
             ' File.ReadAllBytes, and that fails while OriSpie holds it unshared. The handler only
             ' fires if the value actually changes.
@@ -563,6 +572,7 @@ Partial Public Class Form1
 
     Private Sub TextBoxSuche_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBoxSuche.TextChanged
         Dim eingabe As String
+        ListBoxPlayer.BeginUpdate()
         ListBoxPlayer.Items.Clear()
         Dim anzahl As Integer = ListBoxPlayerSuche.Items.Count - 1
         Dim Spielername_Team As String
@@ -598,6 +608,7 @@ Partial Public Class Form1
 
         End If
         Spielername_Team = Nothing
+        ListBoxPlayer.EndUpdate()
 
         If RadioButtonSearchID.Checked = True Then
             ' Setting Text selects the first ID whose text matches exactly, which raises that
@@ -627,6 +638,7 @@ Partial Public Class Form1
         ComboBoxTransferTeams1.Enabled = False
         ' Clearing the text raises TextBoxSuche_TextChanged before the list is rebuilt below.
         TextBoxSuche.Text = ""
+        ListBoxPlayer.BeginUpdate()
         ListBoxPlayer.Items.Clear()
         Dim market As Integer = 0
 
@@ -657,6 +669,7 @@ Partial Public Class Form1
                 ListBoxPlayer.Items.Add(PlayerName.Name)
             End If
         Next
+        ListBoxPlayer.EndUpdate()
     End Sub
 
     Private Sub ComboBoxTransferTeams1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBoxTransferTeams1.SelectedIndexChanged

@@ -263,6 +263,12 @@ Partial Public Class Form1
         ListViewPlayerFormation.Items.Clear()
 
         Dim myPESFile() As Byte = File.ReadAllBytes(TextBoxPfad.Text & ".bak")
+        ' Mono lays a list out again after every Items.Add, so the long fills below run between
+        ' BeginUpdate and EndUpdate.
+        Dim ReloadLists As Object() = {ListBoxPlayer, ListBoxPlayer2, ListBoxPlayerSuche, ComboBoxTransferTeams1, ComboBoxeigenesTeam, ListBoxPlayerID, ListBoxPlayerIDTransfer, ListBoxOffset, ListBoxtransferoffset, ListBoxtransferoffset2, ListBoxTeamID}
+        For Each ReloadList In ReloadLists
+            ReloadList.BeginUpdate()
+        Next
 
         ' Record i starts at 1082 + i * 114; for i = 2 that is 1310. Buffer.BlockCopy throws if
         ' the backup ends before 1082 + 18510 * 114 + 114 = 2,111,336 bytes.
@@ -506,6 +512,9 @@ Partial Public Class Form1
         ' Closed before the league file is opened; everything from the main backup has been read
         ' by now.
         myFileIO.Close()
+        For Each ReloadList In ReloadLists
+            ReloadList.EndUpdate()
+        Next
 
         RadioButtonPlayerSuche.Checked = True
 

@@ -1,5 +1,3 @@
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 Public Class MainWindowTests
     <Fact>
     Public Sub MainWindowOpensWithItsTabsAndMenu()
