@@ -621,16 +621,17 @@ Partial Public Class Form1
 
 
     Private Sub RadioButtonnachTeams_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles RadioButtonnachTeams.CheckedChanged
-        ComboBoxTransferTeams1.Enabled = True
-        ListBoxteamTransfer1.Enabled = True
-        ListBoxteamTransfer1.Visible = True
+        ComboBoxTransferTeams1.Enabled = RadioButtonnachTeams.Checked
+        ListBoxteamTransfer1.Enabled = RadioButtonnachTeams.Checked
+        ListBoxteamTransfer1.Visible = RadioButtonnachTeams.Checked
         ' Team mode shows the roster list in place of ListBoxPlayer; the search box is disabled
-        ' because the roster comes from the combo box.
-        ListBoxPlayer.Visible = False
-        TextBoxSuche.Enabled = False
+        ' because the roster comes from the combo box. Leaving team mode shows them again.
+        ListBoxPlayer.Visible = Not RadioButtonnachTeams.Checked
+        TextBoxSuche.Enabled = Not RadioButtonnachTeams.Checked
     End Sub
 
     Private Sub RadioButtonPlayerSuche_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles RadioButtonPlayerSuche.CheckedChanged
+        If Not RadioButtonPlayerSuche.Checked Then Exit Sub
         ListBoxteamTransfer1.Visible = False
         ListBoxPlayer.Visible = True
         ListBoxPlayer.Enabled = True

@@ -605,4 +605,32 @@ Partial Public Class Form1
         ListBoxMLPlayer.SelectedIndex = 0
     End Sub
 
+    Private Sub ButtonOverride_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOverride.Click
+        ' Der links gewählte Spieler ersetzt den rechts gewählten Spieler
+        PlayerOverrideDummy = File.ReadAllBytes(TextBoxPfad.Text & ".bak")
+        PlayerOverride = New Byte(227) {}
+        Buffer.BlockCopy(PlayerOverrideDummy, ListBoxOffset.Text, PlayerOverride, 0, 228)
+
+        Dim bw14 As New BinaryWriter(File.Open(TextBoxPfadML.Text & ".bak", FileMode.Open))
+        bw14.BaseStream.Position = (ListBoxOffsetTransfer.Text)
+        bw14.Write(PlayerOverride)
+        bw14.Close()
+
+        Dim index As Integer = ListBoxMLPlayer.SelectedIndex
+        ListBoxMLPlayer.Items(index) = ListBoxPlayer2.Text
+        ListBoxMLPlayer.SelectedIndex = index
+    End Sub
+
+    Private Sub ButtonAddPLayer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAddPLayer.Click
+        ' Der links gewählte Spieler kommt in den ersten freien Platz
+        Dim index As Integer = ListBoxMLPlayer.Items.IndexOf(".....")
+        If index < 0 Then Exit Sub
+        ListBoxMLPlayer.SelectedIndex = index
+        ButtonOverride_Click(sender, e)
+    End Sub
+
+    Private Sub ReadmeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadmeToolStripMenuItem.Click
+        MessageBox.Show(File.ReadAllText(Application.StartupPath & "\data\readme.txt"), "Readme", MessageBoxButtons.OK)
+    End Sub
+
 End Class

@@ -1,8 +1,7 @@
 Public Class MainWindowTests
     <Fact>
     Public Sub MainWindowOpensWithItsTabsAndMenu()
-        Using form As New ML_Transfer.Form1()
-            form.Show()
+        Using form = ShownForm()
             Application.DoEvents()
             Assert.True(form.Visible)
             Assert.Equal(2, form.TabControl1.TabPages.Count)

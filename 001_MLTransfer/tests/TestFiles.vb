@@ -24,7 +24,6 @@ Friend Module TestFiles
 
     ''' <summary>Writes EDIT.bin and TM_DATA01.bin into a new folder and returns their paths.</summary>
     Public Function WriteFiles() As String()
-        LinkDataFolder()
         Dim folder = Path.Combine(Path.GetTempPath(), "mltransfer-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
 
@@ -41,6 +40,7 @@ Friend Module TestFiles
         Next
         PutName(edit, 2736804 + 4, "AUSTRIA")
         PutName(edit, 2736804 + 1460 + 4, "BELGIUM")
+        BitConverter.GetBytes(CUShort(9)).CopyTo(edit, 3685968 + 164)
         BitConverter.GetBytes(CUShort(500)).CopyTo(edit, 3916368)
 
         Dim team(9999) As Byte
@@ -77,10 +77,17 @@ Friend Module TestFiles
         If target <> source Then Process.Start("ln", "-sfn """ & source & """ """ & target & """").WaitForExit()
     End Sub
 
-    ''' <summary>Creates a form, opens the two made-up files through the menu and returns it.</summary>
-    Public Function OpenedForm(paths As String()) As ML_Transfer.Form1
+    ''' <summary>Creates the main window and shows it.</summary>
+    Public Function ShownForm() As ML_Transfer.Form1
+        LinkDataFolder()
         Dim form As New ML_Transfer.Form1()
         form.Show()
+        Return form
+    End Function
+
+    ''' <summary>Creates a form, opens the two made-up files through the menu and returns it.</summary>
+    Public Function OpenedForm(paths As String()) As ML_Transfer.Form1
+        Dim form = ShownForm()
         Using New DialogAnswers(paths)
             form.OpenToolStripMenuItem.PerformClick()
         End Using
