@@ -144,7 +144,8 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Only slot 4 sets CheckBoxLoadFormation, and it does so even when this button is being
-    ''' unchecked. It stays True while both clicks below run, so their handlers see it checked.
+    ''' unchecked. It stays True while both clicks below run, so their handlers see it checked,
+    ''' and after them, so the slot switched to next is loaded the same way.
     ''' </summary>
     Private Sub RadioButtonEditTactics4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonEditTactics4.CheckedChanged
 
@@ -186,9 +187,6 @@ Partial Public Class Form1
         ButtonFormationAuslesen.PerformClick()
 
         ButtonLoadFormation.PerformClick()
-
-        ' This reset is skipped if either click handler throws, which leaves the check box True.
-        CheckBoxLoadFormation.Checked = False
 
     End Sub
 

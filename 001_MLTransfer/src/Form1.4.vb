@@ -134,6 +134,7 @@ Partial Public Class Form1
         Dim t As Integer = 0
         Dim i As Integer
 
+        ListBoxOffsetsUebertrag.Items.Clear()
         For i = t To ListBoxMLPlayer.Items.Count - 1
             ListBoxMLPlayer.SetSelected(i, True)
             If ListBoxMLPlayer.Text <> "....." Then
@@ -155,7 +156,7 @@ Partial Public Class Form1
 
         Dim x As Integer
 
-        For x = 0 To ListBoxPlayerFormation.Items.Count - 1
+        For x = ListBoxPlayerFormation.Items.Count - 1 To 0 Step -1
             ListBoxPlayerFormation.SetSelected(x, True)
             If ListBoxPlayerFormation.Text = "....." Then
                 ListBoxPlayerFormation.Items.RemoveAt(ListBoxPlayerFormation.SelectedIndex)
@@ -173,12 +174,19 @@ Partial Public Class Form1
 
         Dim z As Integer
 
-        For z = 0 To ListBoxMLPlayer.Items.Count - 1
+        For z = ListBoxMLPlayer.Items.Count - 1 To 0 Step -1
             ListBoxMLPlayer.SetSelected(z, True)
             If ListBoxMLPlayer.Text = "....." Then
                 ListBoxMLPlayer.Items.RemoveAt(ListBoxMLPlayer.SelectedIndex)
                 ListBoxMLPlayer.Items.Add(".....")
             End If
+        Next
+
+        ' ListBoxOffsetTransfer follows the new order of ListBoxMLPlayer: the filled slots first, in
+        ' the order of ListBoxOffsetsUebertrag, then the empty ones.
+        For Each Offset In ListBoxOffsetsUebertrag.Items
+            ListBoxOffsetTransfer.Items.Remove(Offset)
+            ListBoxOffsetTransfer.Items.Insert(ListBoxOffsetsUebertrag.Items.IndexOf(Offset), Offset)
         Next
 
         ListBoxMLPlayer.SelectedIndex = 0
@@ -202,6 +210,9 @@ Partial Public Class Form1
         ListBoxRegPOSFormation.SelectedIndex = 0
 
         ListViewPlayerFormation.Items.Clear()
+        For Each SetPiece In {ComboBoxShortFK, ComboBoxLongFK, ComboBoxFK2, ComboBoxCornerL, ComboBoxCornerR, ComboBoxPenaltie, ComboBoxCaptain}
+            SetPiece.Items.Clear()
+        Next
         Dim a As Integer
 
         For a = 0 To ListBoxMLPlayer.Items.Count - 1
@@ -599,8 +610,8 @@ Partial Public Class Form1
 
         ich = index
 
-        ListBoxMLPlayer.Items.RemoveAt(ich)
-        ListBoxOffsetTransfer.Items.RemoveAt(ich)
+        ' The slot stays in the team as an empty one, so the list keeps one entry per slot.
+        ListBoxMLPlayer.Items(ich) = "....."
 
         ListBoxMLPlayer.SelectedIndex = 0
     End Sub

@@ -16,7 +16,7 @@ Public Class OpenSaveTests
             Assert.Equal(31, form.ListBoxMLPlayer.Items.Count)
             Assert.Equal({"Karl Lang", "Lars Moe", ".....", "Max Nord", "Nils Ost", "....."}, form.ListBoxMLPlayer.Items.Cast(Of String)().Take(6).ToArray())
             Assert.Equal("MY CLUB", form.ListBoxMLTeam.Items(0).ToString().TrimEnd(ChrW(0)))
-            Assert.Equal("7", form.TextBoxFormationTactics1.Text)
+            Assert.Equal(CStr(Tactic1Y(5) + 256 * Tactic1X(6)), form.TextBoxFormationTactics1.Text)
             Assert.Equal({"0", "1", "2", "3", "4", "5", "6"}, {form.TextBoxShortFK, form.TextBoxLongFK, form.TextBoxFK2, form.TextBoxCornerL, form.TextBoxCornerR, form.TextBoxPenaltie, form.TextBoxCaptain}.Select(Function(t) t.Text).ToArray())
             Assert.True(form.SaveToolStripMenuItem.Enabled)
         End Using

@@ -7,6 +7,8 @@ Imports System.Reflection
 Friend Module TestFiles
     Public ReadOnly EditPlayers As String() = {"Anton Berger", "Bruno Castro", "Carl Dahl", "David Eriksson"}
     Public ReadOnly TeamPlayers As String() = {"Karl Lang", "Lars Moe", "", "Max Nord", "Nils Ost"}
+    Public ReadOnly Tactic1X As Byte() = {12, 12, 14, 14, 26, 26, 28, 28, 40, 40}
+    Public ReadOnly Tactic1Y As Byte() = {64, 46, 88, 22, 66, 44, 90, 20, 66, 44}
     ''' <summary>Offset of edit-file player k's 228-byte slot: its ID, and its name at +50.</summary>
     Public Function EditSlot(k As Integer) As Integer
         Return 1036 + k * 228
@@ -48,9 +50,15 @@ Friend Module TestFiles
             PutName(team, TeamSlot(j) + 50, TeamPlayers(j))
         Next
         PutName(team, 808, "MY CLUB")
-        BitConverter.GetBytes(CShort(7)).CopyTo(team, 1115)
         For s = 0 To 6
             team(1092 + s) = CByte(s)
+        Next
+        ' Tactic 1's X/Y pairs at 1104 and tactic 4's at 1692, for players 2 to 11.
+        For n = 0 To 9
+            team(1104 + 2 * n) = Tactic1X(n)
+            team(1105 + 2 * n) = Tactic1Y(n)
+            team(1692 + 2 * n) = CByte(Tactic1X(n) + 4)
+            team(1693 + 2 * n) = CByte(Tactic1Y(n) + 8)
         Next
 
         Dim paths = {Path.Combine(folder, "EDIT.bin"), Path.Combine(folder, "TM_DATA01.bin")}
@@ -76,6 +84,22 @@ Friend Module TestFiles
         Dim source = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data")
         If target <> source Then Process.Start("ln", "-sfn """ & source & """ """ & target & """").WaitForExit()
     End Sub
+
+    ''' <summary>Raises a control's own event, as a click or a mouse move of the user would.</summary>
+    Public Sub Raise(control As Control, handler As String, args As EventArgs)
+        GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {args})
+    End Sub
+
+    ''' <summary>Shows a tab and clicks its header; tab 1 is the Formation tab.</summary>
+    Public Sub ClickTab(form As ML_Transfer.Form1, Optional tab As Integer = 1)
+        form.TabControl1.SelectedIndex = tab
+        Raise(form.TabControl1, "OnClick", EventArgs.Empty)
+        Application.DoEvents()
+    End Sub
+
+    Public Function Slot(data As Byte(), offset As Integer) As Byte()
+        Return data.Skip(offset).Take(228).ToArray()
+    End Function
 
     ''' <summary>Creates the main window and shows it.</summary>
     Public Function ShownForm() As ML_Transfer.Form1
