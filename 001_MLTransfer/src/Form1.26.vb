@@ -823,6 +823,9 @@ Partial Public Class Form1
 
         RadioButtonEditTactics4.Enabled = False
 
+        ' Restores the checked state cleared at the start, as the saves of tactics 1 and 2 do.
+        CheckBoxLoadFormation.Checked = True
+
         ' The confirmation shows only when direct formation editing was on. That flag is cleared
         ' here, so the next save stays silent unless it is set again.
         If CheckBoxDirectFormationEdit.Checked = True Then
