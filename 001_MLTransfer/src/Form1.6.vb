@@ -12,16 +12,228 @@ Partial Public Class Form1
 
     Private Sub ListViewPlayerFormation_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ListViewPlayerFormation.SelectedIndexChanged
 
-        ' With several rows selected the highest selected index decides. Row i of the list view
-        ' maps to index i in both list boxes, so all three must be built in the same order. Only
-        ' the filled rows, which come first, have an offset, and the list may hold fewer than 31
-        ' rows after a removal.
-        For Each Row As Integer In ListViewPlayerFormation.SelectedIndices
-            If Row < ListBoxOffsetsUebertrag.Items.Count Then
-                ListBoxOffsetsUebertrag.SelectedIndex = Row
-                ListBoxRegPOSFormation.SelectedIndex = Row
-            End If
-        Next
+        ' Each check runs in turn, so with several rows selected the highest selected index
+        ' decides. Rows 0 to 30 are read directly, so the list view must hold at least 31 rows.
+        ' Only the filled rows, which come first, have an entry in ListBoxOffsetsUebertrag.
+        If ListViewPlayerFormation.SelectedIndices.Cast(Of Integer)().Any(Function(Row) Row >= ListBoxOffsetsUebertrag.Items.Count) Then Exit Sub
+        If ListViewPlayerFormation.Items(0).Selected = True Then
+
+            ' Row i of the list view maps to index i in both list boxes, so all three must be
+            ' built in the same order.
+            ListBoxOffsetsUebertrag.SelectedIndex = 0
+            ListBoxRegPOSFormation.SelectedIndex = 0
+
+        End If
+
+        If ListViewPlayerFormation.Items(1).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 1
+            ListBoxRegPOSFormation.SelectedIndex = 1
+
+        End If
+
+        If ListViewPlayerFormation.Items(2).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 2
+            ListBoxRegPOSFormation.SelectedIndex = 2
+
+        End If
+
+        If ListViewPlayerFormation.Items(3).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 3
+            ListBoxRegPOSFormation.SelectedIndex = 3
+
+        End If
+
+        If ListViewPlayerFormation.Items(4).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 4
+            ListBoxRegPOSFormation.SelectedIndex = 4
+
+        End If
+
+        If ListViewPlayerFormation.Items(5).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 5
+            ListBoxRegPOSFormation.SelectedIndex = 5
+
+        End If
+
+        If ListViewPlayerFormation.Items(6).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 6
+            ListBoxRegPOSFormation.SelectedIndex = 6
+
+        End If
+
+        If ListViewPlayerFormation.Items(7).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 7
+            ListBoxRegPOSFormation.SelectedIndex = 7
+
+        End If
+
+        If ListViewPlayerFormation.Items(8).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 8
+            ListBoxRegPOSFormation.SelectedIndex = 8
+
+        End If
+
+        If ListViewPlayerFormation.Items(9).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 9
+            ListBoxRegPOSFormation.SelectedIndex = 9
+
+        End If
+
+        If ListViewPlayerFormation.Items(10).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 10
+            ListBoxRegPOSFormation.SelectedIndex = 10
+
+        End If
+
+        If ListViewPlayerFormation.Items(11).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 11
+            ListBoxRegPOSFormation.SelectedIndex = 11
+
+        End If
+
+        If ListViewPlayerFormation.Items(12).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 12
+            ListBoxRegPOSFormation.SelectedIndex = 12
+
+        End If
+
+        If ListViewPlayerFormation.Items(13).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 13
+            ListBoxRegPOSFormation.SelectedIndex = 13
+
+        End If
+
+        If ListViewPlayerFormation.Items(14).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 14
+            ListBoxRegPOSFormation.SelectedIndex = 14
+
+        End If
+
+        If ListViewPlayerFormation.Items(15).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 15
+            ListBoxRegPOSFormation.SelectedIndex = 15
+
+        End If
+
+        If ListViewPlayerFormation.Items(16).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 16
+            ListBoxRegPOSFormation.SelectedIndex = 16
+
+        End If
+
+        If ListViewPlayerFormation.Items(17).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 17
+            ListBoxRegPOSFormation.SelectedIndex = 17
+
+        End If
+
+        If ListViewPlayerFormation.Items(18).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 18
+            ListBoxRegPOSFormation.SelectedIndex = 18
+
+        End If
+
+        If ListViewPlayerFormation.Items(19).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 19
+            ListBoxRegPOSFormation.SelectedIndex = 19
+
+        End If
+
+        If ListViewPlayerFormation.Items(20).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 20
+            ListBoxRegPOSFormation.SelectedIndex = 20
+
+        End If
+
+        If ListViewPlayerFormation.Items(21).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 21
+            ListBoxRegPOSFormation.SelectedIndex = 21
+
+        End If
+
+        If ListViewPlayerFormation.Items(22).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 22
+            ListBoxRegPOSFormation.SelectedIndex = 22
+
+        End If
+
+        If ListViewPlayerFormation.Items(23).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 23
+            ListBoxRegPOSFormation.SelectedIndex = 23
+
+        End If
+
+        If ListViewPlayerFormation.Items(24).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 24
+            ListBoxRegPOSFormation.SelectedIndex = 24
+
+        End If
+
+        If ListViewPlayerFormation.Items(25).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 25
+            ListBoxRegPOSFormation.SelectedIndex = 25
+
+        End If
+
+        If ListViewPlayerFormation.Items(26).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 26
+            ListBoxRegPOSFormation.SelectedIndex = 26
+
+        End If
+
+        If ListViewPlayerFormation.Items(27).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 27
+            ListBoxRegPOSFormation.SelectedIndex = 27
+
+        End If
+
+        If ListViewPlayerFormation.Items(28).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 28
+            ListBoxRegPOSFormation.SelectedIndex = 28
+
+        End If
+
+        If ListViewPlayerFormation.Items(29).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 29
+            ListBoxRegPOSFormation.SelectedIndex = 29
+
+        End If
+
+        If ListViewPlayerFormation.Items(30).Selected = True Then
+
+            ListBoxOffsetsUebertrag.SelectedIndex = 30
+            ListBoxRegPOSFormation.SelectedIndex = 30
+
+        End If
 
     End Sub
 

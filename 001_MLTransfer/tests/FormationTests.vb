@@ -38,6 +38,7 @@ Public Class FormationTests
         Using form = OpenedForm(WriteFiles())
             ClickTab(form)
             form.ListViewPlayerFormation.Items(30).Selected = True
+            form.ListViewPlayerFormation.Items(30).Selected = False
             form.ListViewPlayerFormation.Items(2).Selected = True
             Assert.Equal(2, form.ListBoxOffsetsUebertrag.SelectedIndex)
         End Using
