@@ -14,8 +14,9 @@ Partial Public Class Form1
 
         ' Each check runs in turn, so with several rows selected the highest selected index
         ' decides. Rows 0 to 30 are read directly, so the list view must hold at least 31 rows.
-        ' Only the filled rows, which come first, have an entry in ListBoxOffsetsUebertrag.
-        If ListViewPlayerFormation.SelectedIndices.Cast(Of Integer)().Any(Function(Row) Row >= ListBoxOffsetsUebertrag.Items.Count) Then Exit Sub
+        ' lvItem_Up and lvItem_Down take a row out for a moment, and only the filled rows, which
+        ' come first, have an entry in ListBoxOffsetsUebertrag.
+        If ListViewPlayerFormation.Items.Count < 31 OrElse ListViewPlayerFormation.SelectedIndices.Cast(Of Integer)().Any(Function(Row) Row >= ListBoxOffsetsUebertrag.Items.Count) Then Exit Sub
         If ListViewPlayerFormation.Items(0).Selected = True Then
 
             ' Row i of the list view maps to index i in both list boxes, so all three must be

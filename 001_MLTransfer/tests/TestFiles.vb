@@ -26,7 +26,7 @@ Friend Module TestFiles
 
     ''' <summary>Writes EDIT.bin and TM_DATA01.bin into a new folder and returns their paths.</summary>
     Public Function WriteFiles() As String()
-        Dim folder = Path.Combine(Path.GetTempPath(), "mltransfer-" & Guid.NewGuid().ToString("N"))
+        Dim folder = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "runs", Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
 
         ' Every record has a name and its index as ID; records 1 to 4 are named players, the
