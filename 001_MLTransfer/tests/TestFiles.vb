@@ -1,8 +1,8 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Made-up edit and team files, written in a temporary folder and encrypted with the cipher
-''' stand-in, and a helper that answers the program's modal windows as they open.
+''' Made-up edit and team files, written in a new folder under the test output and encrypted
+''' with the cipher stand-in, and a helper that answers the program's modal windows as they open.
 ''' </summary>
 Friend Module TestFiles
     Public ReadOnly EditPlayers As String() = {"Anton Berger", "Bruno Castro", "Carl Dahl", "David Eriksson"}

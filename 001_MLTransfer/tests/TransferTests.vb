@@ -40,7 +40,7 @@ Public Class TransferTests
         Using form = OpenedForm(paths)
             form.ListBoxMLPlayer.SelectedIndex = 1
             form.ButtonRemove.PerformClick()
-            Assert.Equal(New Byte(227) {}, File.ReadAllBytes(paths(1) & ".bak").Skip(TeamSlot(1)).Take(228))
+            Assert.Equal(New Byte(227) {}, Slot(File.ReadAllBytes(paths(1) & ".bak"), TeamSlot(1)))
             Assert.DoesNotContain("Lars Moe", form.ListBoxMLPlayer.Items.Cast(Of String)())
         End Using
     End Sub
@@ -61,8 +61,8 @@ Public Class TransferTests
             End Using
         End Using
         Dim team = Decrypted(paths(1))
-        Assert.Equal(edit.Skip(EditSlot(2)).Take(228), team.Skip(TeamSlot(0)).Take(228))
-        Assert.Equal(edit.Skip(EditSlot(3)).Take(228), team.Skip(TeamSlot(2)).Take(228))
+        Assert.Equal(Slot(edit, EditSlot(2)), Slot(team, TeamSlot(0)))
+        Assert.Equal(Slot(edit, EditSlot(3)), Slot(team, TeamSlot(2)))
     End Sub
 
     <Fact>
