@@ -92,8 +92,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ComboBoxTactics_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxTactics1.SelectedIndexChanged, ComboBoxTactics2.SelectedIndexChanged, ComboBoxTactics3.SelectedIndexChanged, ComboBoxTactics4.SelectedIndexChanged
-        ' Only the user's choice counts: TabControl1_click sets all four combo boxes itself.
-        If Not sender.Focused Then Exit Sub
+        ' Only the user's choice counts: TabControl1_click sets all four combo boxes itself while
+        ' the tab control is active. A pick with the mouse leaves the combo box active, but under
+        ' Mono not always focused.
+        If ActiveControl IsNot sender Then Exit Sub
         ' The tactic's save writes the shape's bytes, and the two loaders show its coordinates.
         Dim Taktik As Integer = Array.IndexOf({ComboBoxTactics1, ComboBoxTactics2, ComboBoxTactics3, ComboBoxTactics4}, sender)
         Dim TaktikBoxen As CheckBox() = {CheckBoxTactic1, CheckBoxTactic2, CheckBoxTactic3, CheckBoxTactic4}

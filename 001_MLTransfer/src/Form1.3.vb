@@ -15,10 +15,12 @@ Partial Public Class Form1
             Dim p As Integer
             Dim searchpos = Application.StartupPath + "\data\RegPOS.txt"
             ' Mono lays a list out again after every Items.Add, so the long fills below run between
-            ' BeginUpdate and EndUpdate.
+            ' BeginUpdate and EndUpdate. They start empty, as an Open after a cancelled team dialog
+            ' finds them filled.
             Dim OpenLists As Object() = {ListBoxRegPOS, ListBoxPlayer, ListBoxPlayer2, ListBoxPlayerSuche, ComboBoxTransferTeams1, ComboBoxeigenesTeam, ListBox1, ListBoxPlayerID, ListBoxPlayerIDTransfer, ListBoxOffset, ListBoxtransferoffset, ListBoxtransferoffset2, ListBoxTeamID}
             For Each OpenList In OpenLists
                 OpenList.BeginUpdate()
+                OpenList.Items.Clear()
             Next
             Dim RegPOSPlayer As String
             Dim PlayerName1 As String
@@ -373,12 +375,14 @@ Partial Public Class Form1
             ' fires if the value actually changes.
             RadioButtonPlayerSuche.Checked = True
 
+        Else
+            Exit Sub
         End If
 
         ComboBoxTransferTeams1.Text = "AUSTRIA"
         ComboBoxeigenesTeam.Enabled = False
 
-        ' This second dialog is reached whether or not the EDIT.bin dialog was confirmed.
+        ' This second dialog is reached only when the EDIT.bin dialog was confirmed.
         Dim EDITML_OPEN As New OpenFileDialog()
         Dim TeamPlayerARR As Byte()
         EDITML_OPEN.Filter = "bin File|TM_DATA01.bin; TM_DATA02.bin; TM_DATA03.bin; TM_DATA04.bin; TM_DATA05.bin; TM_DATA06.bin; TM_DATA07.bin; TM_DATA08.bin; TM_DATA09.bin; TM_DATA10.bin"
@@ -524,6 +528,8 @@ Partial Public Class Form1
             ' open it.
             MLREader.Close()
 
+        Else
+            Exit Sub
         End If
 
         TabControl1.Enabled = True
@@ -568,6 +574,7 @@ Partial Public Class Form1
 
     Private Sub ListBoxteamTransfer1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ListBoxteamTransfer1.SelectedIndexChanged
         ListBoxPlayer.Text = ListBoxteamTransfer1.Text
+        ListBoxPlayer2.Text = ListBoxteamTransfer1.Text
     End Sub
 
     Private Sub TextBoxSuche_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBoxSuche.TextChanged

@@ -113,8 +113,14 @@ Public Class FormationTests
         Dim paths = WriteFiles()
         Using form = OpenedForm(paths)
             ClickTab(form)
-            form.ComboBoxTactics1.Focus()
-            form.ComboBoxTactics1.SelectedIndex = 6
+            ' Under Mono the pick arrives while the drop-down window holds the keyboard focus.
+            form.ActiveControl = form.ComboBoxTactics1
+            Using DropDown As New Form()
+                DropDown.Show()
+                DropDown.Focus()
+                Assert.False(form.ComboBoxTactics1.Focused)
+                form.ComboBoxTactics1.SelectedIndex = 6
+            End Using
             Assert.True(form.CheckBoxTactic1.Checked)
             Assert.Equal({"12", "64"}, {form.TextBoxX2.Text, form.TextBoxY2.Text})
             Assert.Equal(New Point(12 * 6 - 18, 4 * 32 - 22), form.Player2.Location)

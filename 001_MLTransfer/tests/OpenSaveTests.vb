@@ -23,6 +23,20 @@ Public Class OpenSaveTests
     End Sub
 
     <Fact>
+    Public Sub CancelledOpensLeaveOpenEnabledAndTheNextOpenListsEachEntryOnce()
+        Dim paths = WriteFiles()
+        Using form = ShownForm()
+            For Each answers In {New String() {}, New String() {paths(0)}, paths}
+                Assert.True(form.Visible And form.OpenToolStripMenuItem.Enabled And Not form.SaveToolStripMenuItem.Enabled)
+                Using New DialogAnswers(answers)
+                    form.OpenToolStripMenuItem.PerformClick()
+                End Using
+            Next
+            Assert.Equal({9256, 9256, 332, 31}, {form.ListBoxPlayer.Items.Count, form.ListBoxPlayer2.Items.Count, form.ComboBoxTransferTeams1.Items.Count, form.ListBoxMLPlayer.Items.Count})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SaveEncryptsTheTeamBackupAndDeletesTheBackups()
         Dim paths = WriteFiles()
         Using form = OpenedForm(paths)

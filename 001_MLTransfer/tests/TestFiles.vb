@@ -121,7 +121,8 @@ End Module
 
 ''' <summary>
 ''' While alive, answers each modal window that opens: a file dialog gets the next path and its
-''' Open button; a message box is closed and its text kept in Messages.
+''' Open button, or its Cancel button when no path is left; a message box is closed and its text
+''' kept in Messages.
 ''' </summary>
 Friend Class DialogAnswers
     Implements IDisposable
@@ -139,12 +140,12 @@ Friend Class DialogAnswers
         For Each window In Application.OpenForms.Cast(Of Form)().ToArray()
             Select Case window.GetType().Name
                 Case "DialogForm"
-                    If paths.Count = 0 OrElse Not window.Visible Then Continue For
-                    Dim path = paths.Dequeue()
-                    For Each combo In AllControls(window).OfType(Of ComboBox)()
+                    If Not window.Visible Then Continue For
+                    Dim path = If(paths.Count = 0, Nothing, paths.Dequeue())
+                    For Each combo In AllControls(window).OfType(Of ComboBox)().Where(Function(c) path IsNot Nothing)
                         combo.Text = path
                     Next
-                    AllControls(window).OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                    AllControls(window).OfType(Of Button)().First(Function(b) b.Text = If(path Is Nothing, "Cancel", "Open")).PerformClick()
                 Case "MessageBoxForm"
                     Messages.Add(window.GetType().GetProperty("UIAMessage", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(window))
                     window.Close()

@@ -22,13 +22,19 @@ Public Class TransferTests
     End Sub
 
     <Fact>
-    Public Sub TeamModeListsTheTeamsRoster()
-        Using form = OpenedForm(WriteFiles())
+    Public Sub TeamModeAddsTheRosterPlayerClickedAfterANameSearch()
+        Dim paths = WriteFiles()
+        Dim edit = Decrypted(paths(0))
+        Using form = OpenedForm(paths)
+            form.TextBoxSuche.Text = "castro"
             form.RadioButtonnachTeams.Checked = True
             Assert.True(form.ListBoxteamTransfer1.Visible And form.ComboBoxTransferTeams1.Enabled)
             form.ComboBoxTransferTeams1.SelectedIndex = 1
             form.ComboBoxTransferTeams1.SelectedIndex = 0
             Assert.Equal(EditPlayers.Skip(1), form.ListBoxteamTransfer1.Items.Cast(Of String)())
+            form.ListBoxteamTransfer1.SelectedIndex = 1
+            form.ButtonAddPLayer.PerformClick()
+            Assert.Equal(Slot(edit, EditSlot(3)), Slot(File.ReadAllBytes(paths(1) & ".bak"), TeamSlot(2)))
             form.RadioButtonPlayerSuche.Checked = True
             Assert.True(form.ListBoxPlayer.Visible And form.TextBoxSuche.Enabled And Not form.ListBoxteamTransfer1.Visible)
         End Using
