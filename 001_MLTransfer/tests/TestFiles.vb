@@ -142,9 +142,11 @@ Friend Class DialogAnswers
                 Case "DialogForm"
                     If Not window.Visible Then Continue For
                     Dim path = If(paths.Count = 0, Nothing, paths.Dequeue())
-                    For Each combo In AllControls(window).OfType(Of ComboBox)().Where(Function(c) path IsNot Nothing)
-                        combo.Text = path
-                    Next
+                    If path IsNot Nothing Then
+                        For Each combo In AllControls(window).OfType(Of ComboBox)()
+                            combo.Text = path
+                        Next
+                    End If
                     AllControls(window).OfType(Of Button)().First(Function(b) b.Text = If(path Is Nothing, "Cancel", "Open")).PerformClick()
                 Case "MessageBoxForm"
                     Messages.Add(window.GetType().GetProperty("UIAMessage", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(window))
