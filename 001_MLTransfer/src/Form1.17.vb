@@ -31,10 +31,9 @@ Partial Public Class Form1
         Dim i As Integer = 1
         While (i < 75)
 
-            Dim file As StreamReader
-            ' The file is reopened on every pass and closed at the end of it, so each pass starts
-            ' again from the first line.
-            file = New StreamReader(fName, System.Text.Encoding.UTF8)
+            ' The file is reopened on every pass and closed at the end of it, also when a line
+            ' throws, so each pass starts again from the first line.
+            Using file As New StreamReader(fName, System.Text.Encoding.UTF8)
             line = ""
 
             Dim curLine As String = ""
@@ -119,7 +118,7 @@ Partial Public Class Form1
                 Y11.Text = CStr(line.Substring(line.IndexOf(":") + 2))
             End If
             i += 1
-            file.Close()
+            End Using
 
         End While
         Dim itl(33) As Object, j As Integer

@@ -75,7 +75,7 @@ Partial Public Class Form1
             JerseyFileReader.Close()
 
             'Taktik Info schreiben
-            Dim myWriter1 As New StreamWriter(Application.StartupPath & "\data\tactic1.txt")
+            Using myWriter1 As New StreamWriter(Application.StartupPath & "\data\tactic1.txt")
             ' The StreamWriter above creates tactic1.txt or overwrites it, and throws
             ' DirectoryNotFoundException if there is no data folder under the startup path. Lines
             ' go X then Y for each player, 2 to 11. CDbl throws InvalidCastException on text that
@@ -102,8 +102,8 @@ Partial Public Class Form1
             myWriter1.WriteLine("X-Rotation Player11: " & CDbl(X11.Text) / 2)
             myWriter1.WriteLine("Y-Rotation Player11: " & CDbl(Y11.Text) / 2)
 
-            ' Close flushes the buffered lines; until then the file may be empty or cut short.
-            myWriter1.Close()
+            ' End Using closes and flushes the writer, also when a conversion above throws.
+            End Using
         End If
 
         ' Same layout as tactic 1 shifted by 0xC4: player 2's pair at 0x514/0x515, player 11's at
@@ -159,7 +159,7 @@ Partial Public Class Form1
             JerseyFileReader.Close()
 
             'Taktik Info schreiben
-            Dim myWriter1 As New StreamWriter(Application.StartupPath & "\data\tactic2.txt")
+            Using myWriter1 As New StreamWriter(Application.StartupPath & "\data\tactic2.txt")
             ' Same twenty lines and culture rules as tactic1.txt; tactic2.txt is overwritten each
             ' time.
             myWriter1.WriteLine("X-Rotation Player2: " & CDbl(X2.Text) / 2)
@@ -184,7 +184,7 @@ Partial Public Class Form1
             myWriter1.WriteLine("Y-Rotation Player11: " & CDbl(Y11.Text) / 2)
 
             ' Flushes tactic2.txt.
-            myWriter1.Close()
+            End Using
         End If
 
         ' 0x5D8 = 0x450 + 2 * 0xC4. Player 2's pair is at 0x5D8/0x5D9, player 11's at 0x5EA/0x5EB.
@@ -238,7 +238,7 @@ Partial Public Class Form1
             JerseyFileReader.Close()
 
             'Taktik Info schreiben
-            Dim myWriter1 As New StreamWriter(Application.StartupPath & "\data\tactic3.txt")
+            Using myWriter1 As New StreamWriter(Application.StartupPath & "\data\tactic3.txt")
             ' Same twenty lines as tactic1.txt; tactic3.txt is overwritten each time.
             myWriter1.WriteLine("X-Rotation Player2: " & CDbl(X2.Text) / 2)
             myWriter1.WriteLine("Y-Rotation Player2: " & CDbl(Y2.Text) / 2)
@@ -262,7 +262,7 @@ Partial Public Class Form1
             myWriter1.WriteLine("Y-Rotation Player11: " & CDbl(Y11.Text) / 2)
 
             ' Flushes tactic3.txt.
-            myWriter1.Close()
+            End Using
         End If
 
         ' 0x69C = 0x450 + 3 * 0xC4. Player 2's pair is at 0x69C/0x69D, player 11's at 0x6AE/0x6AF.
@@ -316,7 +316,7 @@ Partial Public Class Form1
             JerseyFileReader.Close()
 
             'Taktik Info schreiben
-            Dim myWriter1 As New StreamWriter(Application.StartupPath & "\data\tactic4.txt")
+            Using myWriter1 As New StreamWriter(Application.StartupPath & "\data\tactic4.txt")
             ' Same twenty lines as tactic1.txt; tactic4.txt is overwritten each time.
             myWriter1.WriteLine("X-Rotation Player2: " & CDbl(X2.Text) / 2)
             myWriter1.WriteLine("Y-Rotation Player2: " & CDbl(Y2.Text) / 2)
@@ -340,7 +340,7 @@ Partial Public Class Form1
             myWriter1.WriteLine("Y-Rotation Player11: " & CDbl(Y11.Text) / 2)
 
             ' Flushes tactic4.txt.
-            myWriter1.Close()
+            End Using
         End If
 
     End Sub

@@ -15,49 +15,50 @@ Partial Public Class Form1
     ' throws.
     CheckBoxLoadFormation.Checked = False
 
-    ' These checks run in order and each can overwrite f. If the combo boxes hold different
-    ' indexes, the highest matching index from 0 to 10 decides the file.
-    If ComboBoxTactics1.SelectedIndex = 0 Or ComboBoxTactics2.SelectedIndex = 0 Or ComboBoxTactics3.SelectedIndex = 0 Or ComboBoxTactics4.SelectedIndex = 0 Then
+    ' Only the shape box that was just picked, the form's active control, decides the file; the
+    ' other tactics' boxes keep their own shapes.
+    Dim Taktikwahl As ComboBox = ActiveControl
+    If Taktikwahl.SelectedIndex = 0 Then
       f = Application.StartupPath & "\data\tactic\442.txt"
     End If
 
-    If ComboBoxTactics1.SelectedIndex = 1 Or ComboBoxTactics2.SelectedIndex = 1 Or ComboBoxTactics3.SelectedIndex = 1 Or ComboBoxTactics4.SelectedIndex = 1 Then
+    If Taktikwahl.SelectedIndex = 1 Then
       f = Application.StartupPath & "\data\tactic\4312.txt"
     End If
 
-    If ComboBoxTactics1.SelectedIndex = 2 Or ComboBoxTactics2.SelectedIndex = 2 Or ComboBoxTactics3.SelectedIndex = 2 Or ComboBoxTactics4.SelectedIndex = 2 Then
+    If Taktikwahl.SelectedIndex = 2 Then
       f = Application.StartupPath & "\data\tactic\4231.txt"
     End If
 
-    If ComboBoxTactics1.SelectedIndex = 3 Or ComboBoxTactics2.SelectedIndex = 3 Or ComboBoxTactics3.SelectedIndex = 3 Or ComboBoxTactics4.SelectedIndex = 3 Then
+    If Taktikwahl.SelectedIndex = 3 Then
       f = Application.StartupPath & "\data\tactic\4213.txt"
     End If
 
-    If ComboBoxTactics1.SelectedIndex = 4 Or ComboBoxTactics2.SelectedIndex = 4 Or ComboBoxTactics3.SelectedIndex = 4 Or ComboBoxTactics4.SelectedIndex = 4 Then
+    If Taktikwahl.SelectedIndex = 4 Then
       f = Application.StartupPath & "\data\tactic\4321.txt"
     End If
 
-    If ComboBoxTactics1.SelectedIndex = 5 Or ComboBoxTactics2.SelectedIndex = 5 Or ComboBoxTactics3.SelectedIndex = 5 Or ComboBoxTactics4.SelectedIndex = 5 Then
+    If Taktikwahl.SelectedIndex = 5 Then
       f = Application.StartupPath & "\data\tactic\4123.txt"
     End If
 
-    If ComboBoxTactics1.SelectedIndex = 6 Or ComboBoxTactics2.SelectedIndex = 6 Or ComboBoxTactics3.SelectedIndex = 6 Or ComboBoxTactics4.SelectedIndex = 6 Then
+    If Taktikwahl.SelectedIndex = 6 Then
       f = Application.StartupPath & "\data\tactic\433.txt"
     End If
 
-    If ComboBoxTactics1.SelectedIndex = 7 Or ComboBoxTactics2.SelectedIndex = 7 Or ComboBoxTactics3.SelectedIndex = 7 Or ComboBoxTactics4.SelectedIndex = 7 Then
+    If Taktikwahl.SelectedIndex = 7 Then
       f = Application.StartupPath & "\data\tactic\3232.txt"
     End If
 
-    If ComboBoxTactics1.SelectedIndex = 8 Or ComboBoxTactics2.SelectedIndex = 8 Or ComboBoxTactics3.SelectedIndex = 8 Or ComboBoxTactics4.SelectedIndex = 8 Then
+    If Taktikwahl.SelectedIndex = 8 Then
       f = Application.StartupPath & "\data\tactic\3142.txt"
     End If
 
-    If ComboBoxTactics1.SelectedIndex = 9 Or ComboBoxTactics2.SelectedIndex = 9 Or ComboBoxTactics3.SelectedIndex = 9 Or ComboBoxTactics4.SelectedIndex = 9 Then
+    If Taktikwahl.SelectedIndex = 9 Then
       f = Application.StartupPath & "\data\tactic\3223.txt"
     End If
 
-    If ComboBoxTactics1.SelectedIndex = 10 Or ComboBoxTactics2.SelectedIndex = 10 Or ComboBoxTactics3.SelectedIndex = 10 Or ComboBoxTactics4.SelectedIndex = 10 Then
+    If Taktikwahl.SelectedIndex = 10 Then
       f = Application.StartupPath & "\data\tactic\5221.txt"
     End If
 

@@ -28,7 +28,7 @@ Partial Public Class Form1
             Dim PlayerName3 As String
             TextBoxPfad.Text = filename
             p = 0
-            For i = 1 To 9254
+            For i = 1 To 9256
                 Dim sr As New StreamReader(searchpos)
                 RegPOSPlayer = ListBoxPlayerFormation.Text
                 PlayerName3 = ListBoxPlayerFormation.Text
@@ -76,10 +76,10 @@ Partial Public Class Form1
             Dim i1 As Integer
             For i1 = 0 To 18510
                 'Spieler
-                SinglePlayer = New Byte(114) {}
-                ' Player records are read from offset 1082 in 114-byte steps, so i1 = 2 starts at
-                ' 1082 + 228 = 1310.
-                Buffer.BlockCopy(BakFile, (1082 + i1 * 114), SinglePlayer, 0, 114)
+                SinglePlayer = New Byte(228) {}
+                ' i1 rises by 2 each pass, so the 228-byte records are read from offset 1082 in
+                ' 228-byte steps: i1 = 2 starts at 1082 + 228 = 1310.
+                Buffer.BlockCopy(BakFile, (1082 + i1 * 114), SinglePlayer, 0, 228)
                 'Spielerinfos auslesen
                 Dim ListPlayer As New ListOfPlayers
                 Dim p2 As New PESLib.Player.Player(SinglePlayer)
@@ -94,10 +94,10 @@ Partial Public Class Form1
                 ListPlayer.name = PlayerName.Name
                 'Spielerliste im Spielerfeld
                 If PlayerName.Name = "" Then
-                    ' The placeholder keeps ListBoxPlayer indexes equal to record indexes.
-                    ' ListBoxPlayer2 and ListBoxPlayerSuche skip unnamed records, so their indexes
-                    ' can drift from ListBoxPlayer's.
+                    ' The placeholder keeps ListBoxPlayer and ListBoxPlayer2 indexes equal to record
+                    ' indexes. ListBoxPlayerSuche skips unnamed records.
                     ListBoxPlayer.Items.Add("<unnamed_")
+                    ListBoxPlayer2.Items.Add("<unnamed_")
                 Else
                     ListBoxPlayer.Items.Add(PlayerName.Name)
                     ListBoxPlayer2.Items.Add(PlayerName.Name)    'Spielerliste im Spieler2 Feld
@@ -195,7 +195,7 @@ Partial Public Class Form1
             '***PlayerID´s einlesen***
             Dim OriSpie As New BinaryReader(File.Open(TextBoxPfad.Text & ".bak", FileMode.Open))
             Dim i6 As Integer
-            For i6 = 0 To 7938
+            For i6 = 0 To 9255
                 ' One little-endian UInt16 is read per 228-byte record, starting at 1036: i6 = 1
                 ' reads at 1264.
                 OriSpie.BaseStream.Position = 1036 + i6 * 228

@@ -13,41 +13,41 @@ Partial Public Class Form1
         ' This stays False until the last statement of the method, so an exception anywhere on the
         ' way leaves it False.
         CheckBoxLoadFormation.Checked = False
-        ' The eleven checks run in turn and each match overwrites the path, so the highest index
-        ' found in any of the four boxes wins. With ComboBoxTactics1 on 0 and ComboBoxTactics3 on
-        ' 6, 433.txt is loaded. If no box holds an index from 0 to 10, the path stays Nothing and
-        ' the StreamReader constructor throws.
-        If ComboBoxTactics1.SelectedIndex = 0 Or ComboBoxTactics2.SelectedIndex = 0 Or ComboBoxTactics3.SelectedIndex = 0 Or ComboBoxTactics4.SelectedIndex = 0 Then
+        ' Only the shape box that was just picked, the form's active control, decides the path;
+        ' the other tactics' boxes keep their own shapes. If it holds no index from 0 to 10, the
+        ' path stays Nothing and the StreamReader constructor throws.
+        Dim Taktikwahl As ComboBox = ActiveControl
+        If Taktikwahl.SelectedIndex = 0 Then
             Text_FormationPath1 = Application.StartupPath & "\data\tactic\442.txt"
         End If
-        If ComboBoxTactics1.SelectedIndex = 1 Or ComboBoxTactics2.SelectedIndex = 1 Or ComboBoxTactics3.SelectedIndex = 1 Or ComboBoxTactics4.SelectedIndex = 1 Then
+        If Taktikwahl.SelectedIndex = 1 Then
             Text_FormationPath1 = Application.StartupPath & "\data\tactic\4312.txt"
         End If
-        If ComboBoxTactics1.SelectedIndex = 2 Or ComboBoxTactics2.SelectedIndex = 2 Or ComboBoxTactics3.SelectedIndex = 2 Or ComboBoxTactics4.SelectedIndex = 2 Then
+        If Taktikwahl.SelectedIndex = 2 Then
             Text_FormationPath1 = Application.StartupPath & "\data\tactic\4231.txt"
         End If
-        If ComboBoxTactics1.SelectedIndex = 3 Or ComboBoxTactics2.SelectedIndex = 3 Or ComboBoxTactics3.SelectedIndex = 3 Or ComboBoxTactics4.SelectedIndex = 3 Then
+        If Taktikwahl.SelectedIndex = 3 Then
             Text_FormationPath1 = Application.StartupPath & "\data\tactic\4213.txt"
         End If
-        If ComboBoxTactics1.SelectedIndex = 4 Or ComboBoxTactics2.SelectedIndex = 4 Or ComboBoxTactics3.SelectedIndex = 4 Or ComboBoxTactics4.SelectedIndex = 4 Then
+        If Taktikwahl.SelectedIndex = 4 Then
             Text_FormationPath1 = Application.StartupPath & "\data\tactic\4321.txt"
         End If
-        If ComboBoxTactics1.SelectedIndex = 5 Or ComboBoxTactics2.SelectedIndex = 5 Or ComboBoxTactics3.SelectedIndex = 5 Or ComboBoxTactics4.SelectedIndex = 5 Then
+        If Taktikwahl.SelectedIndex = 5 Then
             Text_FormationPath1 = Application.StartupPath & "\data\tactic\4123.txt"
         End If
-        If ComboBoxTactics1.SelectedIndex = 6 Or ComboBoxTactics2.SelectedIndex = 6 Or ComboBoxTactics3.SelectedIndex = 6 Or ComboBoxTactics4.SelectedIndex = 6 Then
+        If Taktikwahl.SelectedIndex = 6 Then
             Text_FormationPath1 = Application.StartupPath & "\data\tactic\433.txt"
         End If
-        If ComboBoxTactics1.SelectedIndex = 7 Or ComboBoxTactics2.SelectedIndex = 7 Or ComboBoxTactics3.SelectedIndex = 7 Or ComboBoxTactics4.SelectedIndex = 7 Then
+        If Taktikwahl.SelectedIndex = 7 Then
             Text_FormationPath1 = Application.StartupPath & "\data\tactic\3232.txt"
         End If
-        If ComboBoxTactics1.SelectedIndex = 8 Or ComboBoxTactics2.SelectedIndex = 8 Or ComboBoxTactics3.SelectedIndex = 8 Or ComboBoxTactics4.SelectedIndex = 8 Then
+        If Taktikwahl.SelectedIndex = 8 Then
             Text_FormationPath1 = Application.StartupPath & "\data\tactic\3142.txt"
         End If
-        If ComboBoxTactics1.SelectedIndex = 9 Or ComboBoxTactics2.SelectedIndex = 9 Or ComboBoxTactics3.SelectedIndex = 9 Or ComboBoxTactics4.SelectedIndex = 9 Then
+        If Taktikwahl.SelectedIndex = 9 Then
             Text_FormationPath1 = Application.StartupPath & "\data\tactic\3223.txt"
         End If
-        If ComboBoxTactics1.SelectedIndex = 10 Or ComboBoxTactics2.SelectedIndex = 10 Or ComboBoxTactics3.SelectedIndex = 10 Or ComboBoxTactics4.SelectedIndex = 10 Then
+        If Taktikwahl.SelectedIndex = 10 Then
             Text_FormationPath1 = Application.StartupPath & "\data\tactic\5221.txt"
         End If
 
@@ -58,7 +58,7 @@ Partial Public Class Form1
         ' field, so the file needs at least 20 lines. Past the end ReadLine returns Nothing, and a
         ' Nothing line at n up to 20 throws at Substring.
         Do While c < 75
-            Dim sp As StreamReader = New StreamReader(Text_FormationPath1, System.Text.Encoding.UTF8)
+            Using sp As StreamReader = New StreamReader(Text_FormationPath1, System.Text.Encoding.UTF8)
             Dim s As String = ""
             Dim s1 As String = ""
             Dim s2 As String = ""
@@ -138,7 +138,7 @@ Partial Public Class Form1
                 TextBoxY11.Text = s.Substring(s.IndexOf(":") + 2) * 2
             End If
             c = c + 1
-            sp.Close()
+            End Using
         Loop
 
         Dim L(33) As Object

@@ -142,7 +142,8 @@ Partial Public Class Form1
             End If
         Next
 
-        ListBoxOffsetsUebertrag.SelectedIndex = 0
+        ' A team whose slots are all empty has no offsets to select.
+        If ListBoxOffsetsUebertrag.Items.Count > 0 Then ListBoxOffsetsUebertrag.SelectedIndex = 0
 
         ListBoxPlayerFormation.Items.Clear()
         Dim v As Integer
@@ -580,7 +581,7 @@ Partial Public Class Form1
             ComboBoxCaptain.SelectedIndex = 11
         End If
 
-        ListBoxOffsetsUebertrag.SelectedIndex = 0
+        If ListBoxOffsetsUebertrag.Items.Count > 0 Then ListBoxOffsetsUebertrag.SelectedIndex = 0
 
         RadioButtonEditTactics1.Checked = True
         CheckBoxTactic1.Checked = False

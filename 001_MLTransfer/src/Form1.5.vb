@@ -16,7 +16,7 @@ Partial Public Class Form1
         Dim z As Integer = 0
 
         ' Runs once per list item. With an empty list the body never runs and dummy_sorted.bin is
-        ' never created, so the DeleteFile after the loop throws FileNotFoundException.
+        ' never created.
         For i As Integer = z To Me.ListBoxOffsetsUebertrag.Items.Count - 1
 
             ' The blocks below key on SelectedIndex and read Text, so they rely on this call
@@ -564,8 +564,8 @@ Partial Public Class Form1
         kw0.Close()
 
         ' Deleted only after the loop, because every slot reuses it. It exists only when the list
-        ' had at least one item.
-        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\data\dummy_sorted.bin")
+        ' had at least one item, and File.Delete passes over a missing file.
+        System.IO.File.Delete(Application.StartupPath & "\data\dummy_sorted.bin")
 
         ' All of transfer.bin is copied back, not just the slots. Its length sets how many backup
         ' bytes from 2176 are replaced: the template length, or more if slots reached past it.

@@ -273,12 +273,13 @@ Partial Public Class Form1
             ReloadList.BeginUpdate()
         Next
 
-        ' Record i starts at 1082 + i * 114; for i = 2 that is 1310. Buffer.BlockCopy throws if
-        ' the backup ends before 1082 + 18510 * 114 + 114 = 2,111,336 bytes.
+        ' i rises by 2 each pass, so record i / 2 starts at 1082 + i * 114; for i = 2 that is 1310.
+        ' Buffer.BlockCopy throws if the backup ends before 1082 + 18510 * 114 + 228 = 2,111,450
+        ' bytes.
         For i = 0 To 18510
 
-            ReDim SinglePlayer(114)
-            Buffer.BlockCopy(myPESFile, (1082 + (i * 114)), SinglePlayer, 0, 114)
+            ReDim SinglePlayer(228)
+            Buffer.BlockCopy(myPESFile, (1082 + (i * 114)), SinglePlayer, 0, 228)
 
             Dim oList As New ListOfPlayers
 
@@ -293,10 +294,11 @@ Partial Public Class Form1
 
             oList.name = myPlayerName.Name
 
-            ' Empty names go only to ListBoxPlayer, so its index follows the record number, while
-            ' ListBoxPlayer2 and ListBoxPlayerSuche skip them and their indices do not.
+            ' Empty names go to ListBoxPlayer and ListBoxPlayer2 as a placeholder, so their index
+            ' follows the record number, while ListBoxPlayerSuche skips them.
             If myPlayerName.Name = "" Then
                 ListBoxPlayer.Items.Add("<unnamed_")
+                ListBoxPlayer2.Items.Add("<unnamed_")
             Else
                 ListBoxPlayer.Items.Add(myPlayerName.Name)
                 ListBoxPlayer2.Items.Add(myPlayerName.Name)
@@ -490,7 +492,7 @@ Partial Public Class Form1
         ' byte of 5 gives 1041, not "51036".
         TextBoxNextOffset.Text = TextBoxFormel.Text + 1036
 
-        For is01 = 0 To 8473
+        For is01 = 0 To 9255
             ' Offsets step by 228 from the computed base; with a first byte of 0 they are 1036,
             ' 1264, 1492 and so on.
             ListBoxOffset.Items.Add(TextBoxNextOffset.Text + (is01 * 228))
@@ -627,12 +629,13 @@ Partial Public Class Form1
             ListBoxPlayerFormation.Items.Add(ListBoxMLPlayer.Text)
         Next
 
-        For i = 0 To ListBoxPlayerFormation.Items.Count - 1
+        For i = ListBoxPlayerFormation.Items.Count - 1 To 0 Step -1
             ListBoxPlayerFormation.SetSelected(i, True)
 
             If ListBoxPlayerFormation.Text = "....." Then
                 ' Removing and re-appending keeps the count unchanged, so the loop bound stays
-                ' valid while empty slots move towards the end.
+                ' valid while empty slots move towards the end. Stepping backwards, no item is
+                ' skipped when the next one moves up into the removed index.
                 ListBoxPlayerFormation.Items.RemoveAt(ListBoxPlayerFormation.SelectedIndex)
                 ListBoxPlayerFormation.Items.Add(".....")
             End If
@@ -649,7 +652,7 @@ Partial Public Class Form1
             ListBoxMLPlayer.Items.Add(ListBoxPlayerFormation.Text)
         Next
 
-        For i = 0 To ListBoxMLPlayer.Items.Count - 1
+        For i = ListBoxMLPlayer.Items.Count - 1 To 0 Step -1
             ListBoxMLPlayer.SetSelected(i, True)
 
             If ListBoxMLPlayer.Text = "....." Then
@@ -709,9 +712,8 @@ Partial Public Class Form1
             End If
 
         Next
-        ' If all 31 slots are empty this list has no items and setting index 0 throws
-        ' ArgumentOutOfRangeException.
-        ListBoxOffsetsUebertrag.SelectedIndex = 0
+        ' If all 31 slots are empty this list has no items to select.
+        If ListBoxOffsetsUebertrag.Items.Count > 0 Then ListBoxOffsetsUebertrag.SelectedIndex = 0
 
 
         MessageBox.Show("Formation saved...", "Done...", MessageBoxButtons.OK)

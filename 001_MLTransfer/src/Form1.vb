@@ -96,7 +96,7 @@ Partial Public Class Form1
     ''' repaints nor responds to input until the call returns.
     ''' </summary>
     <DllImportAttribute("Kernel32.dll", SetLastError:=True)>
-    Private Shared Sub Sleep(ByVal dwMilliseconds As Long)
+    Private Shared Sub Sleep(ByVal dwMilliseconds As Integer)
     End Sub
 
 

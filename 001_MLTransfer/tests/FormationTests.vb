@@ -113,6 +113,8 @@ Public Class FormationTests
         Dim paths = WriteFiles()
         Using form = OpenedForm(paths)
             ClickTab(form)
+            ' Tactic 4 keeps a shape of its own, which the pick for tactic 1 does not load.
+            form.ComboBoxTactics4.SelectedIndex = 10
             ' Under Mono the pick arrives while the drop-down window holds the keyboard focus.
             form.ActiveControl = form.ComboBoxTactics1
             Using DropDown As New Form()
@@ -129,6 +131,23 @@ Public Class FormationTests
             Assert.Equal(New Byte() {12, 64, 12, 46}, saved.Skip(1104).Take(4))
             Assert.Equal(New Byte() {7, 1, 9, 8, 21, 19, 17, 30, 29, 38}, saved.Skip(1125).Take(10))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ATeamWithoutPlayersShowsAndSavesItsLineUp()
+        Dim paths = WriteFiles()
+        Using form = OpenedForm(paths)
+            For Each name In {"Karl Lang", "Lars Moe", "Max Nord", "Nils Ost"}
+                form.ListBoxMLPlayer.SelectedIndex = form.ListBoxMLPlayer.Items.IndexOf(name)
+                form.ButtonRemove.PerformClick()
+            Next
+            ClickTab(form)
+            Assert.Empty(form.ListBoxOffsetsUebertrag.Items)
+            SaveLineUp(form)
+        End Using
+        Dim saved = File.ReadAllBytes(paths(1) & ".bak")
+        Assert.Equal(New Byte(227) {}, Slot(saved, TeamSlot(0)))
+        Assert.Equal(6, saved(1098))
     End Sub
 
     <Fact>

@@ -29,12 +29,12 @@ Friend Module TestFiles
         Dim folder = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "runs", Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
 
-        ' Every record has a name and its index as ID; records 1 to 4 are named players, the
-        ' first team of the edit file.
+        ' Every record has its index as ID and, but for record 100, a name; records 1 to 4 are
+        ' named players, the first team of the edit file.
         Dim edit(4899999) As Byte
         For k = 0 To 9255
             BitConverter.GetBytes(CUShort(k)).CopyTo(edit, EditSlot(k))
-            PutName(edit, EditSlot(k) + 50, If(k >= 1 AndAlso k <= EditPlayers.Length, EditPlayers(k - 1), "Player " & k))
+            PutName(edit, EditSlot(k) + 50, If(k >= 1 AndAlso k <= EditPlayers.Length, EditPlayers(k - 1), If(k = 100, "", "Player " & k)))
         Next
         For k = 1 To EditPlayers.Length
             edit(EditSlot(k) + 200) = CByte(k)

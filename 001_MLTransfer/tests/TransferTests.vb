@@ -22,6 +22,17 @@ Public Class TransferTests
     End Sub
 
     <Fact>
+    Public Sub PickingAPlayerSelectsHisOwnRecordPastAnUnnamedOneAndToTheLast()
+        Using form = OpenedForm(WriteFiles())
+            For Each record In {101, 9255}
+                form.ListBoxPlayer.SelectedIndex = record
+                Assert.Equal("Player " & record, form.ListBoxPlayer2.Text)
+                Assert.Equal(CStr(EditSlot(record)), form.ListBoxOffset.Text)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TeamModeAddsTheRosterPlayerClickedAfterANameSearch()
         Dim paths = WriteFiles()
         Dim edit = Decrypted(paths(0))

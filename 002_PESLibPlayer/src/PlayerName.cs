@@ -99,9 +99,8 @@ namespace PESLib.Player
             }
             set
             {
-                // Values outside 1..128 make ToSByte throw. Zero and negative values are kept as
-                // their two's-complement byte.
-                _utility._player[68] = (byte)(Convert.ToSByte(value - 1));
+                // Values outside 1..256, the range the getter gives, make ToByte throw.
+                _utility._player[68] = Convert.ToByte(value - 1);
             }
         }
     }
