@@ -264,6 +264,11 @@ Partial Public Class Form1
         ListBoxMLPlayer.Items.Clear()
         ListBoxOffsetsUebertrag.Items.Clear()
         ListViewPlayerFormation.Items.Clear()
+        ' The save wrote the filled slots first, in the order of the line-up, so the rows read
+        ' below follow the slots in their own order again.
+        Dim Slots = ListBoxOffsetTransfer.Items.Cast(Of String)().OrderBy(Function(Offset) CInt(Offset)).ToArray()
+        ListBoxOffsetTransfer.Items.Clear()
+        ListBoxOffsetTransfer.Items.AddRange(Slots)
 
         Dim myPESFile() As Byte = File.ReadAllBytes(TextBoxPfad.Text & ".bak")
         ' Mono lays a list out again after every Items.Add, so the long fills below run between
@@ -413,10 +418,9 @@ Partial Public Class Form1
 
 
         'Read 16 Bit ID
-        Dim myFileIO As BinaryReader
         ' File.Open with only a mode opens the file read/write and unshared, so this reader must
-        ' be closed before the backup is opened again.
-        myFileIO = New BinaryReader(File.Open(TextBoxPfad.Text & ".bak", FileMode.Open))
+        ' be closed before the backup is opened again, also when a read throws.
+        Using myFileIO As New BinaryReader(File.Open(TextBoxPfad.Text & ".bak", FileMode.Open))
 
         For i = 0 To 9255
             ' IDs are read as little-endian unsigned 16-bit values at a 228-byte stride.
@@ -516,7 +520,7 @@ Partial Public Class Form1
 
         ' Closed before the league file is opened; everything from the main backup has been read
         ' by now.
-        myFileIO.Close()
+        End Using
         For Each ReloadList In ReloadLists
             ReloadList.EndUpdate()
         Next

@@ -153,6 +153,7 @@ Public Class FormationTests
     <Fact>
     Public Sub SaveLineUpCompactsSavesTheSetPiecesAndReloads()
         Dim paths = WriteFiles()
+        Dim edit = Decrypted(paths(0))
         Using form = OpenedForm(paths)
             form.ListBoxMLPlayer.SelectedIndex = 1
             form.ButtonRemove.PerformClick()
@@ -161,9 +162,14 @@ Public Class FormationTests
             SaveLineUp(form)
             Assert.Equal({"Karl Lang", "Max Nord", "Nils Ost", "....."}, form.ListBoxMLPlayer.Items.Cast(Of String)().Take(4))
             Assert.Equal(31, form.ListBoxMLPlayer.Items.Count)
+            ' After the reload Add fills the first empty row, the slot after Nils Ost.
+            ClickTab(form, 0)
+            form.ListBoxPlayer.SelectedIndex = 2
+            form.ButtonAddPLayer.PerformClick()
         End Using
         Dim saved = File.ReadAllBytes(paths(1) & ".bak")
         Assert.Equal(2, saved(1098))
         Assert.Equal("Max Nord", System.Text.Encoding.UTF8.GetString(saved, TeamSlot(1) + 50, 8))
+        Assert.Equal(Slot(edit, EditSlot(2)), Slot(saved, TeamSlot(3)))
     End Sub
 End Class
