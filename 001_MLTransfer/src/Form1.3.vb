@@ -193,7 +193,7 @@ Partial Public Class Form1
             Next i2
 
             '***PlayerID´s einlesen***
-            Dim OriSpie As New BinaryReader(File.Open(TextBoxPfad.Text & ".bak", FileMode.Open))
+            Using OriSpie As New BinaryReader(File.Open(TextBoxPfad.Text & ".bak", FileMode.Open))
             Dim i6 As Integer
             For i6 = 0 To 9255
                 ' One little-endian UInt16 is read per 228-byte record, starting at 1036: i6 = 1
@@ -366,11 +366,11 @@ Partial Public Class Form1
 
             '******************************************************************
 
-            OriSpie.Close()
+            End Using
             For Each OpenList In OpenLists
                 OpenList.EndUpdate()
             Next
-            ' This must stay after OriSpie.Close(). The CheckedChanged handler reads the .bak with
+            ' This must stay after OriSpie is closed. The CheckedChanged handler reads the .bak with
             ' File.ReadAllBytes, and that fails while OriSpie holds it unshared. The handler only
             ' fires if the value actually changes.
             RadioButtonPlayerSuche.Checked = True
@@ -427,7 +427,7 @@ Partial Public Class Form1
                 End If
             Next j
 
-            Dim MLREader As New BinaryReader(File.Open(TextBoxPfadML.Text & ".bak", FileMode.Open))
+            Using MLREader As New BinaryReader(File.Open(TextBoxPfadML.Text & ".bak", FileMode.Open))
             Dim ListTEAM As New ListOfPlayers
             Dim e0 As Integer
             For e0 = 0 To 0
@@ -525,8 +525,8 @@ Partial Public Class Form1
             ListBoxMLTeam.SelectedIndex = 0
 
             ' Closing releases the unshared handle on the .bak so later ReadAllBytes calls can
-            ' open it.
-            MLREader.Close()
+            ' open it, also when a read above throws.
+            End Using
 
         Else
             Exit Sub

@@ -551,8 +551,7 @@ Partial Public Class Form1
 
         Next
 
-        Dim myMLSFileIO As BinaryReader
-        myMLSFileIO = New BinaryReader(File.Open(TextBoxPfadML.Text & ".bak", FileMode.Open))
+        Using myMLSFileIO As New BinaryReader(File.Open(TextBoxPfadML.Text & ".bak", FileMode.Open))
         Dim oListMLT As New ListOfPlayers
 
         For TeamID = 0 To 0
@@ -598,7 +597,7 @@ Partial Public Class Form1
         ' one.
         ListBoxMLPlayer.SelectedIndex = 0
         ListBoxMLTeam.SelectedIndex = 0
-        myMLSFileIO.Close()
+        End Using
 
 
 
