@@ -57,7 +57,7 @@ namespace PESLib.Player
             {
                 // One bit in the high byte at 72. Bits 9..15 of the same word hold the FK and PK
                 // types from Motion.
-                return Convert.ToString((stFoot)(int)this._utility.GetValue(72, 8, 1));
+                return Convert.ToString((stFoot)this._utility.GetValue(72, 8, 1));
             }
             set
             {
@@ -76,7 +76,7 @@ namespace PESLib.Player
             {
                 // The top two bits of the high byte at 100. Code 3 has no name and would come back
                 // as "3".
-                return Convert.ToString((injLevel)(int)this._utility.GetValue(100, 14, 3));
+                return Convert.ToString((injLevel)this._utility.GetValue(100, 14, 3));
             }
             set
             {

@@ -12,17 +12,17 @@ namespace PESLib.Player
         /// Maps a stored 4-bit code to a signed offset. For example, code 9 reads as -7 and code 15
         /// as -1. Codes 0 and 8 both read as 0.
         /// </summary>
-        private static int[] _healthOffset = new int[] { 0, 1, 2, 3, 4, 5, 6, 7, 0, -7, -6, -5, -4, -3, -2, -1 };
+        private static int[] _bodyOffset = new int[] { 0, 1, 2, 3, 4, 5, 6, 7, 0, -7, -6, -5, -4, -3, -2, -1 };
 
         /// <summary>
         /// Turns a signed offset back into its 4-bit code. The first match wins, so 0 is always
         /// written as code 0, never 8. Values outside -7..7 also fall back to code 0.
         /// </summary>
-        private int Replace(int _val)
+        private int ToCode(int offset)
         {
-            for (int i = 0; i < _healthOffset.Length; i++)
+            for (int i = 0; i < _bodyOffset.Length; i++)
             {
-                if (_healthOffset[i] == _val)
+                if (_bodyOffset[i] == offset)
                     return i;
             }
             return 0;
@@ -79,13 +79,13 @@ namespace PESLib.Player
             {
                 // The shift picks the nibble. Shift 12 is the upper half of byte 154 and shift 8
                 // the lower half, so NeckLength and NeckWidth share one byte.
-                return _healthOffset[(int)_utility.GetValue(154, 12, 15)];
+                return _bodyOffset[(int)_utility.GetValue(154, 12, 15)];
             }
             set
             {
                 // SetValue clears only this nibble, so the other body field in the same byte is
                 // kept.
-                _utility.SetValue(154, 12, 15, Replace(value));
+                _utility.SetValue(154, 12, 15, ToCode(value));
             }
         }
 
@@ -96,11 +96,11 @@ namespace PESLib.Player
         {
             get
             {
-                return _healthOffset[(int)_utility.GetValue(154, 8, 15)];
+                return _bodyOffset[(int)_utility.GetValue(154, 8, 15)];
             }
             set
             {
-                _utility.SetValue(154, 8, 15, Replace(value));
+                _utility.SetValue(154, 8, 15, ToCode(value));
             }
         }
 
@@ -111,11 +111,11 @@ namespace PESLib.Player
         {
             get
             {
-                return _healthOffset[(int)_utility.GetValue(158, 8, 15)];
+                return _bodyOffset[(int)_utility.GetValue(158, 8, 15)];
             }
             set
             {
-                _utility.SetValue(158, 8, 15, Replace(value));
+                _utility.SetValue(158, 8, 15, ToCode(value));
             }
         }
 
@@ -126,11 +126,11 @@ namespace PESLib.Player
         {
             get
             {
-                return _healthOffset[(int)_utility.GetValue(158, 12, 15)];
+                return _bodyOffset[(int)_utility.GetValue(158, 12, 15)];
             }
             set
             {
-                _utility.SetValue(158, 12, 15, Replace(value));
+                _utility.SetValue(158, 12, 15, ToCode(value));
             }
         }
 
@@ -141,11 +141,11 @@ namespace PESLib.Player
         {
             get
             {
-                return _healthOffset[(int)_utility.GetValue(155, 12, 15)];
+                return _bodyOffset[(int)_utility.GetValue(155, 12, 15)];
             }
             set
             {
-                _utility.SetValue(155, 12, 15, Replace(value));
+                _utility.SetValue(155, 12, 15, ToCode(value));
             }
         }
 
@@ -156,11 +156,11 @@ namespace PESLib.Player
         {
             get
             {
-                return _healthOffset[(int)_utility.GetValue(156, 8, 15)];
+                return _bodyOffset[(int)_utility.GetValue(156, 8, 15)];
             }
             set
             {
-                _utility.SetValue(156, 8, 15, Replace(value));
+                _utility.SetValue(156, 8, 15, ToCode(value));
             }
         }
 
@@ -171,11 +171,11 @@ namespace PESLib.Player
         {
             get
             {
-                return _healthOffset[(int)_utility.GetValue(155, 8, 15)];
+                return _bodyOffset[(int)_utility.GetValue(155, 8, 15)];
             }
             set
             {
-                _utility.SetValue(155, 8, 15, Replace(value));
+                _utility.SetValue(155, 8, 15, ToCode(value));
             }
         }
 
@@ -186,11 +186,11 @@ namespace PESLib.Player
         {
             get
             {
-                return _healthOffset[(int)_utility.GetValue(156, 12, 15)];
+                return _bodyOffset[(int)_utility.GetValue(156, 12, 15)];
             }
             set
             {
-                _utility.SetValue(156, 12, 15, Replace(value));
+                _utility.SetValue(156, 12, 15, ToCode(value));
             }
         }
 
@@ -201,11 +201,11 @@ namespace PESLib.Player
         {
             get
             {
-                return _healthOffset[(int)_utility.GetValue(157, 8, 15)];
+                return _bodyOffset[(int)_utility.GetValue(157, 8, 15)];
             }
             set
             {
-                _utility.SetValue(157, 8, 15, Replace(value));
+                _utility.SetValue(157, 8, 15, ToCode(value));
             }
         }
 
@@ -216,11 +216,11 @@ namespace PESLib.Player
         {
             get
             {
-                return _healthOffset[(int)_utility.GetValue(157, 12, 15)];
+                return _bodyOffset[(int)_utility.GetValue(157, 12, 15)];
             }
             set
             {
-                _utility.SetValue(157, 12, 15, Replace(value));
+                _utility.SetValue(157, 12, 15, ToCode(value));
             }
         }
 
@@ -231,11 +231,11 @@ namespace PESLib.Player
         {
             get
             {
-                return _healthOffset[(int)_utility.GetValue(159, 8, 15)];
+                return _bodyOffset[(int)_utility.GetValue(159, 8, 15)];
             }
             set
             {
-                _utility.SetValue(159, 8, 15, Replace(value));
+                _utility.SetValue(159, 8, 15, ToCode(value));
             }
         }
 
@@ -247,11 +247,11 @@ namespace PESLib.Player
             get
             {
                 // Unlike the other head fields, head width lives in the upper nibble of byte 110.
-                return _healthOffset[(int)_utility.GetValue(110, 12, 15)];
+                return _bodyOffset[(int)_utility.GetValue(110, 12, 15)];
             }
             set
             {
-                _utility.SetValue(110, 12, 15, Replace(value));
+                _utility.SetValue(110, 12, 15, ToCode(value));
             }
         }
 
@@ -262,11 +262,11 @@ namespace PESLib.Player
         {
             get
             {
-                return _healthOffset[(int)_utility.GetValue(159, 12, 15)];
+                return _bodyOffset[(int)_utility.GetValue(159, 12, 15)];
             }
             set
             {
-                _utility.SetValue(159, 12, 15, Replace(value));
+                _utility.SetValue(159, 12, 15, ToCode(value));
             }
         }
     }

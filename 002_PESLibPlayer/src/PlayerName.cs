@@ -46,7 +46,7 @@ namespace PESLib.Player
         {
             get
             {
-                string data = new System.Text.UTF8Encoding().GetString(_utility._player, 50, 16);
+                string data = new System.Text.UTF8Encoding().GetString(_utility._player, 50, _utility.sLen);
                 char[] endLine = new char[] { '\x00' };
                 return data.Split(endLine)[0];
             }

@@ -228,7 +228,7 @@ namespace PESLib.Player
             {
                 // The name is parsed case-insensitively. Names not in PositionType, such as the
                 // property names SW or DM, throw.
-                this._utility.SetValue(73, 12, 0xF, (int)(PositionType)Enum.Parse(typeof(PositionType), value, true));
+                this._utility.SetValue(73, 12, 0xF, (int)Enum.Parse(typeof(PositionType), value, true));
             }
         }
 
@@ -251,7 +251,7 @@ namespace PESLib.Player
             }
             set
             {
-                this._utility.SetValue(101, 14, 0x3, (int)(SideType)Enum.Parse(typeof(SideType), value, true));
+                this._utility.SetValue(101, 14, 0x3, (int)Enum.Parse(typeof(SideType), value, true));
             }
         }
     }

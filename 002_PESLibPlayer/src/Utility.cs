@@ -57,34 +57,34 @@ namespace PESLib.Player
         {
             // Bit idx of byte 102, where index 0 is the least significant bit after the reverse.
             // idx must be 0..7.
-            char[] _data2 = Convert.ToString(_data[102], 2).PadLeft(8, '0').ToCharArray();
-            Array.Reverse(_data2);
-            return Convert.ToBoolean(Convert.ToInt16(_data2[idx].ToString()));
+            char[] bits = Convert.ToString(_data[102], 2).PadLeft(8, '0').ToCharArray();
+            Array.Reverse(bits);
+            return Convert.ToBoolean(Convert.ToInt16(bits[idx].ToString()));
         }
 
         internal void SetBinary(int idx, bool value)
         {
             // Rebuilds byte 102 from its eight bits with one bit replaced. The other seven flags
             // are kept.
-            string[] _data2 = ToStringArray(Convert.ToString(_data[102], 2).PadLeft(8, '0'));
+            string[] bits = ToStringArray(Convert.ToString(_data[102], 2).PadLeft(8, '0'));
             int flagSum = 0;
-            Array.Reverse(_data2);
-            _data2[idx] = Convert.ToInt16(value).ToString();
+            Array.Reverse(bits);
+            bits[idx] = Convert.ToInt16(value).ToString();
 
             for (int i = 0; i < 8; ++i)
-                flagSum += Convert.ToInt16(_data2[i].ToString()) << i;
+                flagSum += Convert.ToInt16(bits[i]) << i;
 
             _data[102] = Convert.ToByte(flagSum);
         }
 
         internal string[] ToStringArray(string value)
         {
-            string[] _data = new string[value.Length];
+            string[] chars = new string[value.Length];
 
-            for (int i = 0; i < _data.Length; i++)
-                _data[i] = value[i].ToString();
+            for (int i = 0; i < chars.Length; i++)
+                chars[i] = value[i].ToString();
 
-            return _data;
+            return chars;
         }
 
         internal int nLen
