@@ -1,7 +1,6 @@
 Imports System
 Imports System.io.Stream
 Imports System.Security.Cryptography
-Imports PES2008Lib
 Imports System.IO.Compression
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form

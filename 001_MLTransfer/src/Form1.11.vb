@@ -1,8 +1,6 @@
-Imports PES2008Lib
 Imports System.Math
 Imports drawing = System.Drawing
 Imports System.Windows.Forms.ListView.ListViewItemCollection
-Imports PES_Plugin
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

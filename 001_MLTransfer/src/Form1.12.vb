@@ -1,4 +1,3 @@
-Imports PES2008Lib
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

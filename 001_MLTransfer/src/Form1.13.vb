@@ -1,7 +1,3 @@
-Imports PES2008Lib.SearchReader
-Imports PES2008Lib.ConverterUtility
-Imports PES2008Lib.SwapUtility
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

@@ -1,6 +1,5 @@
 Imports System.IO.File
 Imports System.Security.Cryptography
-Imports PES2008Lib
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form

@@ -1,4 +1,3 @@
-Imports PES2008Lib.PES2008
 Imports System.IO
 Imports System.Text
 

@@ -1,7 +1,3 @@
-Imports PES2008Lib.MemoryTools
-Imports PES2008Lib.FileIO
-Imports PES2008Lib.PES2008File
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

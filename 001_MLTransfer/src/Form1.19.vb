@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Drawing.Bitmap
 Imports System.Drawing.Image
-Imports PES2008Lib
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

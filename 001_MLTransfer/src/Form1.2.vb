@@ -1,4 +1,3 @@
-Imports PES2008Lib
 Imports System.Drawing.Drawing2D
 
 Partial Public Class Form1

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports PES2008Lib
 
 
 Partial Public Class Form1

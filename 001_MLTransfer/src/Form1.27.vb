@@ -1,6 +1,3 @@
-Imports PES2008Lib.EditorDAT
-Imports PES2008Lib.EditorBIN
-Imports PES2008Lib.EditorASP
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

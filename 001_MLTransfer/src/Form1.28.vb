@@ -1,7 +1,3 @@
-Imports PES2008Lib.PESDB
-Imports PES2008LIB.PESUtil
-Imports PES2008LIB
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

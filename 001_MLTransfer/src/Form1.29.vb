@@ -1,6 +1,5 @@
 Imports System.IO.Path
 Imports Microsoft.Win32
-Imports PES2008Lib
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form

@@ -1,9 +1,6 @@
-Imports PES2008Lib.BitManipulation
-Imports PES2008Lib.PESInfo
 Imports System.IO
 Imports System.Math
 Imports System.Object
-Imports PES2008Lib.FileES
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form

@@ -1,7 +1,3 @@
-Imports PES2008Lib
-Imports PES2008Lib.SerializationHelper
-
-
 Partial Public Class Form1
 
     ''' <summary>

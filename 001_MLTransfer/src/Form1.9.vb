@@ -1,6 +1,5 @@
 Imports System.Windows.Forms
 Imports System.Media
-Imports PES2008Lib
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

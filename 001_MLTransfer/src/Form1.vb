@@ -1,4 +1,3 @@
-Imports PES2008Lib.Memory
 Imports System.Runtime.InteropServices
 Imports System.Threading
 
