@@ -1,6 +1,5 @@
 Imports System.IO
 
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
@@ -22,218 +21,111 @@ Partial Public Class Form1
 
         'Tactics4
 
-        Dim Formationint4X1 As BinaryWriter
+        Dim TacticWriter4X1 As BinaryWriter
         ' Every path in this method points at the same backup file. FileMode.Open requires it to
         ' exist already; if it is missing, the first File.Open below throws and nothing is
         ' written.
-        Dim Formationinp4X1 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4X1 As Byte
-        Dim Formationbiq4X1 As Byte
-        Dim Formationbiw4X1 As Byte
+        Dim TacticPath4X1 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationinw4X1 As BinaryWriter
-        Dim Formationup4X1 As String = TextBoxPfadML.Text & ".bak"
+        Dim CoordinateWriter4X1 As BinaryWriter
+        Dim CoordinatePath4X1 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationint4Y1 As BinaryWriter
-        Dim Formationinp4Y1 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4Y1 As Byte
-        Dim Formationbiq4Y1 As Byte
-        Dim Formationbiw4Y1 As Byte
+        Dim CoordinateWriter4Y1 As BinaryWriter
+        Dim CoordinatePath4Y1 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationinw4Y1 As BinaryWriter
-        Dim Formationup4Y1 As String = TextBoxPfadML.Text & ".bak"
+        Dim TacticWriter4X2 As BinaryWriter
+        Dim TacticPath4X2 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationint4X2 As BinaryWriter
-        Dim Formationinp4X2 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4X2 As Byte
-        Dim Formationbiq4X2 As Byte
-        Dim Formationbiw4X2 As Byte
+        Dim CoordinateWriter4X2 As BinaryWriter
+        Dim CoordinatePath4X2 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationinw4X2 As BinaryWriter
-        Dim Formationup4X2 As String = TextBoxPfadML.Text & ".bak"
+        Dim CoordinateWriter4Y2 As BinaryWriter
+        Dim CoordinatePath4Y2 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationint4Y2 As BinaryWriter
-        Dim Formationinp4Y2 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4Y2 As Byte
-        Dim Formationbiq4Y2 As Byte
-        Dim Formationbiw4Y2 As Byte
+        Dim TacticWriter4X3 As BinaryWriter
+        Dim TacticPath4X3 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationinw4Y2 As BinaryWriter
-        Dim Formationup4Y2 As String = TextBoxPfadML.Text & ".bak"
+        Dim CoordinateWriter4X3 As BinaryWriter
+        Dim CoordinatePath4X3 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationint4X3 As BinaryWriter
-        Dim Formationinp4X3 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4X3 As Byte
-        Dim Formationbiq4X3 As Byte
-        Dim Formationbiw4X3 As Byte
+        Dim CoordinateWriter4Y3 As BinaryWriter
+        Dim CoordinatePath4Y3 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationinw4X3 As BinaryWriter
-        Dim Formationup4X3 As String = TextBoxPfadML.Text & ".bak"
+        Dim TacticWriter4X4 As BinaryWriter
+        Dim TacticPath4X4 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationint4Y3 As BinaryWriter
-        Dim Formationinp4Y3 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4Y3 As Byte
-        Dim Formationbiq4Y3 As Byte
-        Dim Formationbiw4Y3 As Byte
+        Dim CoordinateWriter4X4 As BinaryWriter
+        Dim CoordinatePath4X4 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationinw4Y3 As BinaryWriter
-        Dim Formationup4Y3 As String = TextBoxPfadML.Text & ".bak"
+        Dim CoordinateWriter4Y4 As BinaryWriter
+        Dim CoordinatePath4Y4 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationint4X4 As BinaryWriter
-        Dim Formationinp4X4 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4X4 As Byte
-        Dim Formationbiq4X4 As Byte
-        Dim Formationbiw4X4 As Byte
+        Dim TacticWriter4X5 As BinaryWriter
+        Dim TacticPath4X5 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationinw4X4 As BinaryWriter
-        Dim Formationup4X4 As String = TextBoxPfadML.Text & ".bak"
+        Dim CoordinateWriter4X5 As BinaryWriter
+        Dim CoordinatePath4X5 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationint4Y4 As BinaryWriter
-        Dim Formationinp4Y4 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4Y4 As Byte
-        Dim Formationbiq4Y4 As Byte
-        Dim Formationbiw4Y4 As Byte
+        Dim CoordinateWriter4Y5 As BinaryWriter
+        Dim CoordinatePath4Y5 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationinw4Y4 As BinaryWriter
-        Dim Formationup4Y4 As String = TextBoxPfadML.Text & ".bak"
+        Dim TacticWriter4X6 As BinaryWriter
+        Dim TacticPath4X6 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationint4X5 As BinaryWriter
-        Dim Formationinp4X5 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4X5 As Byte
-        Dim Formationbiq4X5 As Byte
-        Dim Formationbiw4X5 As Byte
+        Dim CoordinateWriter4X6 As BinaryWriter
+        Dim CoordinatePath4X6 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationinw4X5 As BinaryWriter
-        Dim Formationup4X5 As String = TextBoxPfadML.Text & ".bak"
+        Dim CoordinateWriter4Y6 As BinaryWriter
+        Dim CoordinatePath4Y6 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationint4Y5 As BinaryWriter
-        Dim Formationinp4Y5 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4Y5 As Byte
-        Dim Formationbiq4Y5 As Byte
-        Dim Formationbiw4Y5 As Byte
+        Dim TacticWriter4X7 As BinaryWriter
+        Dim TacticPath4X7 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationinw4Y5 As BinaryWriter
-        Dim Formationup4Y5 As String = TextBoxPfadML.Text & ".bak"
+        Dim CoordinateWriter4X7 As BinaryWriter
+        Dim CoordinatePath4X7 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationint4X6 As BinaryWriter
-        Dim Formationinp4X6 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4X6 As Byte
-        Dim Formationbiq4X6 As Byte
-        Dim Formationbiw4X6 As Byte
+        Dim CoordinateWriter4Y7 As BinaryWriter
+        Dim CoordinatePath4Y7 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationinw4X6 As BinaryWriter
-        Dim Formationup4X6 As String = TextBoxPfadML.Text & ".bak"
+        Dim TacticWriter4X8 As BinaryWriter
+        Dim TacticPath4X8 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationint4Y6 As BinaryWriter
-        Dim Formationinp4Y6 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4Y6 As Byte
-        Dim Formationbiq4Y6 As Byte
-        Dim Formationbiw4Y6 As Byte
+        Dim CoordinateWriter4X8 As BinaryWriter
+        Dim CoordinatePath4X8 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationinw4Y6 As BinaryWriter
-        Dim Formationup4Y6 As String = TextBoxPfadML.Text & ".bak"
+        Dim CoordinateWriter4Y8 As BinaryWriter
+        Dim CoordinatePath4Y8 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationint4X7 As BinaryWriter
-        Dim Formationinp4X7 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4X7 As Byte
-        Dim Formationbiq4X7 As Byte
-        Dim Formationbiw4X7 As Byte
+        Dim TacticWriter4X9 As BinaryWriter
+        Dim TacticPath4X9 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationinw4X7 As BinaryWriter
-        Dim Formationup4X7 As String = TextBoxPfadML.Text & ".bak"
+        Dim CoordinateWriter4X9 As BinaryWriter
+        Dim CoordinatePath4X9 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationint4Y7 As BinaryWriter
-        Dim Formationinp4Y7 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4Y7 As Byte
-        Dim Formationbiq4Y7 As Byte
-        Dim Formationbiw4Y7 As Byte
+        Dim CoordinateWriter4Y9 As BinaryWriter
+        Dim CoordinatePath4Y9 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationinw4Y7 As BinaryWriter
-        Dim Formationup4Y7 As String = TextBoxPfadML.Text & ".bak"
+        Dim TacticWriter4X10 As BinaryWriter
+        Dim TacticPath4X10 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationint4X8 As BinaryWriter
-        Dim Formationinp4X8 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4X8 As Byte
-        Dim Formationbiq4X8 As Byte
-        Dim Formationbiw4X8 As Byte
+        Dim CoordinateWriter4X10 As BinaryWriter
+        Dim CoordinatePath4X10 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationinw4X8 As BinaryWriter
-        Dim Formationup4X8 As String = TextBoxPfadML.Text & ".bak"
+        Dim CoordinateWriter4Y10 As BinaryWriter
+        Dim CoordinatePath4Y10 As String = TextBoxPfadML.Text & ".bak"
 
-        Dim Formationint4Y8 As BinaryWriter
-        Dim Formationinp4Y8 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4Y8 As Byte
-        Dim Formationbiq4Y8 As Byte
-        Dim Formationbiw4Y8 As Byte
-
-        Dim Formationinw4Y8 As BinaryWriter
-        Dim Formationup4Y8 As String = TextBoxPfadML.Text & ".bak"
-
-        Dim Formationint4X9 As BinaryWriter
-        Dim Formationinp4X9 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4X9 As Byte
-        Dim Formationbiq4X9 As Byte
-        Dim Formationbiw4X9 As Byte
-
-        Dim Formationinw4X9 As BinaryWriter
-        Dim Formationup4X9 As String = TextBoxPfadML.Text & ".bak"
-
-        Dim Formationint4Y9 As BinaryWriter
-        Dim Formationinp4Y9 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4Y9 As Byte
-        Dim Formationbiq4Y9 As Byte
-        Dim Formationbiw4Y9 As Byte
-
-        Dim Formationinw4Y9 As BinaryWriter
-        Dim Formationup4Y9 As String = TextBoxPfadML.Text & ".bak"
-
-        Dim Formationint4X10 As BinaryWriter
-        Dim Formationinp4X10 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4X10 As Byte
-        Dim Formationbiq4X10 As Byte
-        Dim Formationbiw4X10 As Byte
-
-        Dim Formationinw4X10 As BinaryWriter
-        Dim Formationup4X10 As String = TextBoxPfadML.Text & ".bak"
-
-        Dim Formationint4Y10 As BinaryWriter
-        Dim Formationinp4Y10 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4Y10 As Byte
-        Dim Formationbiq4Y10 As Byte
-        Dim Formationbiw4Y10 As Byte
-
-        Dim Formationinw4Y10 As BinaryWriter
-        Dim Formationup4Y10 As String = TextBoxPfadML.Text & ".bak"
-
-        Dim Formationint4X11 As BinaryWriter
-        Dim Formationinp4X11 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4X11 As Byte
-        Dim Formationbiq4X11 As Byte
-        Dim Formationbiw4X11 As Byte
-
-        Dim Formationinw4X11 As BinaryWriter
-        Dim Formationup4X11 As String = TextBoxPfadML.Text & ".bak"
-
-        Dim Formationint4Y11 As BinaryWriter
-        Dim Formationinp4Y11 As String = TextBoxPfadML.Text & ".bak"
-        Dim Formationbit4Y11 As Byte
-        Dim Formationbiq4Y11 As Byte
-        Dim Formationbiw4Y11 As Byte
-
-        Dim Formationinw4Y11 As BinaryWriter
-        Dim Formationup4Y11 As String = TextBoxPfadML.Text & ".bak"
-
+        Dim TacticWriter4X11 As BinaryWriter
+        Dim TacticPath4X11 As String = TextBoxPfadML.Text & ".bak"
 
         ' Each coordinate gets its own open, seek, write and close. File.Open with only a mode
         ' opens the file without sharing, so a writer must be closed before the next one opens the
         ' same path, or that open fails.
-        Formationinw4X1 = New System.IO.BinaryWriter(File.Open(Formationup4X1, FileMode.Open))
-
+        CoordinateWriter4X1 = New System.IO.BinaryWriter(File.Open(CoordinatePath4X1, FileMode.Open))
 
         ' Coordinates are stored as interleaved X/Y byte pairs from &H69C to &H6AF, ten pairs in
         ' all. Pair n has X at &H69C + 2*(n-1) and Y one byte later, so pair 5 has X at &H6A4 and
         ' Y at &H6A5.
-        Formationinw4X1.BaseStream.Position = &H69C
+        CoordinateWriter4X1.BaseStream.Position = &H69C
 
         Dim ChangeFormX1 As Byte
         ' Pair 1 is fed from X2/Y2, so pair n reads from the boxes numbered n+1, up to X11/Y11 for
@@ -241,224 +133,224 @@ Partial Public Class Form1
         ' out-of-range value, makes CType throw, and no later byte in this method is written.
         ChangeFormX1 = CType(X2.Text, Byte)
 
-        Formationinw4X1.Write(ChangeFormX1)
+        CoordinateWriter4X1.Write(ChangeFormX1)
         ' Closing flushes the single byte to disk and releases the file for the next open.
-        Formationinw4X1.Close()
+        CoordinateWriter4X1.Close()
 
-        Formationinw4Y1 = New System.IO.BinaryWriter(File.Open(Formationup4Y1, FileMode.Open))
+        CoordinateWriter4Y1 = New System.IO.BinaryWriter(File.Open(CoordinatePath4Y1, FileMode.Open))
 
 
-        Formationinw4Y1.BaseStream.Position = &H69D
+        CoordinateWriter4Y1.BaseStream.Position = &H69D
 
         Dim ChangeFormY1 As Byte
         ChangeFormY1 = CType(Y2.Text, Byte)
 
-        Formationinw4Y1.Write(ChangeFormY1)
-        Formationinw4Y1.Close()
+        CoordinateWriter4Y1.Write(ChangeFormY1)
+        CoordinateWriter4Y1.Close()
 
-        Formationinw4X2 = New System.IO.BinaryWriter(File.Open(Formationup4X2, FileMode.Open))
+        CoordinateWriter4X2 = New System.IO.BinaryWriter(File.Open(CoordinatePath4X2, FileMode.Open))
 
 
-        Formationinw4X2.BaseStream.Position = &H69E
+        CoordinateWriter4X2.BaseStream.Position = &H69E
 
         Dim ChangeFormX2 As Byte
         ChangeFormX2 = CType(X3.Text, Byte)
 
-        Formationinw4X2.Write(ChangeFormX2)
-        Formationinw4X2.Close()
+        CoordinateWriter4X2.Write(ChangeFormX2)
+        CoordinateWriter4X2.Close()
 
-        Formationinw4Y2 = New System.IO.BinaryWriter(File.Open(Formationup4Y2, FileMode.Open))
+        CoordinateWriter4Y2 = New System.IO.BinaryWriter(File.Open(CoordinatePath4Y2, FileMode.Open))
 
 
-        Formationinw4Y2.BaseStream.Position = &H69F
+        CoordinateWriter4Y2.BaseStream.Position = &H69F
 
         Dim ChangeFormY2 As Byte
         ChangeFormY2 = CType(Y3.Text, Byte)
 
-        Formationinw4Y2.Write(ChangeFormY2)
-        Formationinw4Y2.Close()
+        CoordinateWriter4Y2.Write(ChangeFormY2)
+        CoordinateWriter4Y2.Close()
 
 
-        Formationinw4X3 = New System.IO.BinaryWriter(File.Open(Formationup4X3, FileMode.Open))
+        CoordinateWriter4X3 = New System.IO.BinaryWriter(File.Open(CoordinatePath4X3, FileMode.Open))
 
 
-        Formationinw4X3.BaseStream.Position = &H6A0
+        CoordinateWriter4X3.BaseStream.Position = &H6A0
 
         Dim ChangeFormX3 As Byte
         ChangeFormX3 = CType(X4.Text, Byte)
 
-        Formationinw4X3.Write(ChangeFormX3)
-        Formationinw4X3.Close()
+        CoordinateWriter4X3.Write(ChangeFormX3)
+        CoordinateWriter4X3.Close()
 
-        Formationinw4Y3 = New System.IO.BinaryWriter(File.Open(Formationup4Y3, FileMode.Open))
+        CoordinateWriter4Y3 = New System.IO.BinaryWriter(File.Open(CoordinatePath4Y3, FileMode.Open))
 
 
-        Formationinw4Y3.BaseStream.Position = &H6A1
+        CoordinateWriter4Y3.BaseStream.Position = &H6A1
 
         Dim ChangeFormY3 As Byte
         ChangeFormY3 = CType(Y4.Text, Byte)
 
-        Formationinw4Y3.Write(ChangeFormY3)
-        Formationinw4Y3.Close()
+        CoordinateWriter4Y3.Write(ChangeFormY3)
+        CoordinateWriter4Y3.Close()
 
 
-        Formationinw4X4 = New System.IO.BinaryWriter(File.Open(Formationup4X4, FileMode.Open))
+        CoordinateWriter4X4 = New System.IO.BinaryWriter(File.Open(CoordinatePath4X4, FileMode.Open))
 
 
-        Formationinw4X4.BaseStream.Position = &H6A2
+        CoordinateWriter4X4.BaseStream.Position = &H6A2
 
         Dim ChangeFormX4 As Byte
         ChangeFormX4 = CType(X5.Text, Byte)
 
-        Formationinw4X4.Write(ChangeFormX4)
-        Formationinw4X4.Close()
+        CoordinateWriter4X4.Write(ChangeFormX4)
+        CoordinateWriter4X4.Close()
 
-        Formationinw4Y4 = New System.IO.BinaryWriter(File.Open(Formationup4Y4, FileMode.Open))
+        CoordinateWriter4Y4 = New System.IO.BinaryWriter(File.Open(CoordinatePath4Y4, FileMode.Open))
 
 
-        Formationinw4Y4.BaseStream.Position = &H6A3
+        CoordinateWriter4Y4.BaseStream.Position = &H6A3
 
         Dim ChangeFormY4 As Byte
         ChangeFormY4 = CType(Y5.Text, Byte)
 
-        Formationinw4Y4.Write(ChangeFormY4)
-        Formationinw4Y4.Close()
+        CoordinateWriter4Y4.Write(ChangeFormY4)
+        CoordinateWriter4Y4.Close()
 
-        Formationinw4X5 = New System.IO.BinaryWriter(File.Open(Formationup4X5, FileMode.Open))
+        CoordinateWriter4X5 = New System.IO.BinaryWriter(File.Open(CoordinatePath4X5, FileMode.Open))
 
 
-        Formationinw4X5.BaseStream.Position = &H6A4
+        CoordinateWriter4X5.BaseStream.Position = &H6A4
 
         Dim ChangeFormX5 As Byte
         ChangeFormX5 = CType(X6.Text, Byte)
 
-        Formationinw4X5.Write(ChangeFormX5)
-        Formationinw4X5.Close()
+        CoordinateWriter4X5.Write(ChangeFormX5)
+        CoordinateWriter4X5.Close()
 
-        Formationinw4Y5 = New System.IO.BinaryWriter(File.Open(Formationup4Y5, FileMode.Open))
+        CoordinateWriter4Y5 = New System.IO.BinaryWriter(File.Open(CoordinatePath4Y5, FileMode.Open))
 
 
-        Formationinw4Y5.BaseStream.Position = &H6A5
+        CoordinateWriter4Y5.BaseStream.Position = &H6A5
 
         Dim ChangeFormY5 As Byte
         ChangeFormY5 = CType(Y6.Text, Byte)
 
-        Formationinw4Y5.Write(ChangeFormY5)
-        Formationinw4Y5.Close()
+        CoordinateWriter4Y5.Write(ChangeFormY5)
+        CoordinateWriter4Y5.Close()
 
 
-        Formationinw4X6 = New System.IO.BinaryWriter(File.Open(Formationup4X6, FileMode.Open))
+        CoordinateWriter4X6 = New System.IO.BinaryWriter(File.Open(CoordinatePath4X6, FileMode.Open))
 
 
-        Formationinw4X6.BaseStream.Position = &H6A6
+        CoordinateWriter4X6.BaseStream.Position = &H6A6
 
         Dim ChangeFormX6 As Byte
         ChangeFormX6 = CType(X7.Text, Byte)
 
-        Formationinw4X6.Write(ChangeFormX6)
-        Formationinw4X6.Close()
+        CoordinateWriter4X6.Write(ChangeFormX6)
+        CoordinateWriter4X6.Close()
 
-        Formationinw4Y6 = New System.IO.BinaryWriter(File.Open(Formationup4Y6, FileMode.Open))
+        CoordinateWriter4Y6 = New System.IO.BinaryWriter(File.Open(CoordinatePath4Y6, FileMode.Open))
 
 
-        Formationinw4Y6.BaseStream.Position = &H6A7
+        CoordinateWriter4Y6.BaseStream.Position = &H6A7
 
         Dim ChangeFormY6 As Byte
         ChangeFormY6 = CType(Y7.Text, Byte)
 
-        Formationinw4Y6.Write(ChangeFormY6)
-        Formationinw4Y6.Close()
+        CoordinateWriter4Y6.Write(ChangeFormY6)
+        CoordinateWriter4Y6.Close()
 
-        Formationinw4X7 = New System.IO.BinaryWriter(File.Open(Formationup4X7, FileMode.Open))
+        CoordinateWriter4X7 = New System.IO.BinaryWriter(File.Open(CoordinatePath4X7, FileMode.Open))
 
 
-        Formationinw4X7.BaseStream.Position = &H6A8
+        CoordinateWriter4X7.BaseStream.Position = &H6A8
 
         Dim ChangeFormX7 As Byte
         ChangeFormX7 = CType(X8.Text, Byte)
 
-        Formationinw4X7.Write(ChangeFormX7)
-        Formationinw4X7.Close()
+        CoordinateWriter4X7.Write(ChangeFormX7)
+        CoordinateWriter4X7.Close()
 
-        Formationinw4Y7 = New System.IO.BinaryWriter(File.Open(Formationup4Y7, FileMode.Open))
+        CoordinateWriter4Y7 = New System.IO.BinaryWriter(File.Open(CoordinatePath4Y7, FileMode.Open))
 
 
-        Formationinw4Y7.BaseStream.Position = &H6A9
+        CoordinateWriter4Y7.BaseStream.Position = &H6A9
 
         Dim ChangeFormY7 As Byte
         ChangeFormY7 = CType(Y8.Text, Byte)
 
-        Formationinw4Y7.Write(ChangeFormY7)
-        Formationinw4Y7.Close()
+        CoordinateWriter4Y7.Write(ChangeFormY7)
+        CoordinateWriter4Y7.Close()
 
 
-        Formationinw4X8 = New System.IO.BinaryWriter(File.Open(Formationup4X8, FileMode.Open))
+        CoordinateWriter4X8 = New System.IO.BinaryWriter(File.Open(CoordinatePath4X8, FileMode.Open))
 
 
-        Formationinw4X8.BaseStream.Position = &H6AA
+        CoordinateWriter4X8.BaseStream.Position = &H6AA
 
         Dim ChangeFormX8 As Byte
         ChangeFormX8 = CType(X9.Text, Byte)
 
-        Formationinw4X8.Write(ChangeFormX8)
-        Formationinw4X8.Close()
+        CoordinateWriter4X8.Write(ChangeFormX8)
+        CoordinateWriter4X8.Close()
 
-        Formationinw4Y8 = New System.IO.BinaryWriter(File.Open(Formationup4Y8, FileMode.Open))
+        CoordinateWriter4Y8 = New System.IO.BinaryWriter(File.Open(CoordinatePath4Y8, FileMode.Open))
 
 
-        Formationinw4Y8.BaseStream.Position = &H6AB
+        CoordinateWriter4Y8.BaseStream.Position = &H6AB
 
         Dim ChangeFormY8 As Byte
         ChangeFormY8 = CType(Y9.Text, Byte)
 
-        Formationinw4Y8.Write(ChangeFormY8)
-        Formationinw4Y8.Close()
+        CoordinateWriter4Y8.Write(ChangeFormY8)
+        CoordinateWriter4Y8.Close()
 
 
-        Formationinw4X9 = New System.IO.BinaryWriter(File.Open(Formationup4X9, FileMode.Open))
+        CoordinateWriter4X9 = New System.IO.BinaryWriter(File.Open(CoordinatePath4X9, FileMode.Open))
 
 
-        Formationinw4X9.BaseStream.Position = &H6AC
+        CoordinateWriter4X9.BaseStream.Position = &H6AC
 
         Dim ChangeFormX9 As Byte
         ChangeFormX9 = CType(X10.Text, Byte)
 
-        Formationinw4X9.Write(ChangeFormX9)
-        Formationinw4X9.Close()
+        CoordinateWriter4X9.Write(ChangeFormX9)
+        CoordinateWriter4X9.Close()
 
-        Formationinw4Y9 = New System.IO.BinaryWriter(File.Open(Formationup4Y9, FileMode.Open))
+        CoordinateWriter4Y9 = New System.IO.BinaryWriter(File.Open(CoordinatePath4Y9, FileMode.Open))
 
 
-        Formationinw4Y9.BaseStream.Position = &H6AD
+        CoordinateWriter4Y9.BaseStream.Position = &H6AD
 
         Dim ChangeFormY9 As Byte
         ChangeFormY9 = CType(Y10.Text, Byte)
 
-        Formationinw4Y9.Write(ChangeFormY9)
-        Formationinw4Y9.Close()
+        CoordinateWriter4Y9.Write(ChangeFormY9)
+        CoordinateWriter4Y9.Close()
 
 
-        Formationinw4X10 = New System.IO.BinaryWriter(File.Open(Formationup4X10, FileMode.Open))
+        CoordinateWriter4X10 = New System.IO.BinaryWriter(File.Open(CoordinatePath4X10, FileMode.Open))
 
 
-        Formationinw4X10.BaseStream.Position = &H6AE
+        CoordinateWriter4X10.BaseStream.Position = &H6AE
 
         Dim ChangeFormX10 As Byte
         ChangeFormX10 = CType(X11.Text, Byte)
 
-        Formationinw4X10.Write(ChangeFormX10)
-        Formationinw4X10.Close()
+        CoordinateWriter4X10.Write(ChangeFormX10)
+        CoordinateWriter4X10.Close()
 
-        Formationinw4Y10 = New System.IO.BinaryWriter(File.Open(Formationup4Y10, FileMode.Open))
+        CoordinateWriter4Y10 = New System.IO.BinaryWriter(File.Open(CoordinatePath4Y10, FileMode.Open))
 
 
-        Formationinw4Y10.BaseStream.Position = &H6AF
+        CoordinateWriter4Y10.BaseStream.Position = &H6AF
 
         Dim ChangeFormY10 As Byte
         ChangeFormY10 = CType(Y11.Text, Byte)
 
-        Formationinw4Y10.Write(ChangeFormY10)
-        Formationinw4Y10.Close()
+        CoordinateWriter4Y10.Write(ChangeFormY10)
+        CoordinateWriter4Y10.Close()
 
         ' The tactic block runs only when CheckBoxTactic4 is ticked. Otherwise only the twenty
         ' coordinate bytes above are written.
@@ -469,7 +361,7 @@ Partial Public Class Form1
             ' written, but the steps after the block still run.
             If ComboBoxTactics4.SelectedIndex = 0 Then
 
-                Formationint4X1 = New System.IO.BinaryWriter(File.Open(Formationinp4X1, FileMode.Open))
+                TacticWriter4X1 = New System.IO.BinaryWriter(File.Open(TacticPath4X1, FileMode.Open))
 
                 Dim i As Integer
                 ' Writes one byte per item, so the item count sets how many bytes follow &H6B1.
@@ -483,7 +375,6 @@ Partial Public Class Form1
 
                     Dim xi As Integer
 
-                    Dim nb As Integer
 
                     ' From and To are the same index, so this inner loop runs exactly once, with
                     ' xi equal to i.
@@ -492,7 +383,7 @@ Partial Public Class Form1
                         ' Tactic bytes start at &H6B1, one past &H6B0, which this method never
                         ' writes. Item i lands at &H6B1 + i, so item 3 goes to &H6B4 and an
                         ' 11-item list fills &H6B1 to &H6BB.
-                        Formationint4X1.BaseStream.Position = &H6B1 + (xi * 1)
+                        TacticWriter4X1.BaseStream.Position = &H6B1 + (xi * 1)
 
                         Dim bt As Byte
 
@@ -501,20 +392,20 @@ Partial Public Class Form1
                         ' already written stay in the file.
                         bt = CType(ListBox442.Text, Byte)
 
-                        Formationint4X1.Write(bt)
+                        TacticWriter4X1.Write(bt)
 
                     Next
 
                 Next
                 ' A single writer serves the whole list, so the file stays locked until this
                 ' close.
-                Formationint4X1.Close()
+                TacticWriter4X1.Close()
 
             End If
 
             If ComboBoxTactics4.SelectedIndex = 1 Then
 
-                Formationint4X2 = New System.IO.BinaryWriter(File.Open(Formationinp4X2, FileMode.Open))
+                TacticWriter4X2 = New System.IO.BinaryWriter(File.Open(TacticPath4X2, FileMode.Open))
 
                 Dim i As Integer
                 For i = 0 To ListBox4312.Items.Count - 1
@@ -523,28 +414,27 @@ Partial Public Class Form1
 
                     Dim xk As Integer
 
-                    Dim mb As Integer
 
                     For xk = ListBox4312.SelectedIndex To ListBox4312.SelectedIndex
 
-                        Formationint4X2.BaseStream.Position = &H6B1 + (xk * 1)
+                        TacticWriter4X2.BaseStream.Position = &H6B1 + (xk * 1)
 
                         Dim bu As Byte
 
                         bu = CType(ListBox4312.Text, Byte)
 
-                        Formationint4X2.Write(bu)
+                        TacticWriter4X2.Write(bu)
 
                     Next
 
                 Next
-                Formationint4X2.Close()
+                TacticWriter4X2.Close()
 
             End If
 
             If ComboBoxTactics4.SelectedIndex = 2 Then
 
-                Formationint4X3 = New System.IO.BinaryWriter(File.Open(Formationinp4X3, FileMode.Open))
+                TacticWriter4X3 = New System.IO.BinaryWriter(File.Open(TacticPath4X3, FileMode.Open))
 
                 Dim i As Integer
                 For i = 0 To ListBox4231.Items.Count - 1
@@ -553,28 +443,27 @@ Partial Public Class Form1
 
                     Dim xP As Integer
 
-                    Dim nG As Integer
 
                     For xP = ListBox4231.SelectedIndex To ListBox4231.SelectedIndex
 
-                        Formationint4X3.BaseStream.Position = &H6B1 + (xP * 1)
+                        TacticWriter4X3.BaseStream.Position = &H6B1 + (xP * 1)
 
                         Dim bv As Byte
 
                         bv = CType(ListBox4231.Text, Byte)
 
-                        Formationint4X3.Write(bv)
+                        TacticWriter4X3.Write(bv)
 
                     Next
 
                 Next
-                Formationint4X3.Close()
+                TacticWriter4X3.Close()
 
             End If
 
             If ComboBoxTactics4.SelectedIndex = 3 Then
 
-                Formationint4X4 = New System.IO.BinaryWriter(File.Open(Formationinp4X4, FileMode.Open))
+                TacticWriter4X4 = New System.IO.BinaryWriter(File.Open(TacticPath4X4, FileMode.Open))
 
                 Dim i As Integer
                 For i = 0 To ListBox4213.Items.Count - 1
@@ -583,28 +472,27 @@ Partial Public Class Form1
 
                     Dim xog As Integer
 
-                    Dim nc As Integer
 
                     For xog = ListBox4213.SelectedIndex To ListBox4213.SelectedIndex
 
-                        Formationint4X4.BaseStream.Position = &H6B1 + (xog * 1)
+                        TacticWriter4X4.BaseStream.Position = &H6B1 + (xog * 1)
 
                         Dim bw As Byte
 
                         bw = CType(ListBox4213.Text, Byte)
 
-                        Formationint4X4.Write(bw)
+                        TacticWriter4X4.Write(bw)
 
                     Next
 
                 Next
-                Formationint4X4.Close()
+                TacticWriter4X4.Close()
 
             End If
 
             If ComboBoxTactics4.SelectedIndex = 4 Then
 
-                Formationint4X5 = New System.IO.BinaryWriter(File.Open(Formationinp4X5, FileMode.Open))
+                TacticWriter4X5 = New System.IO.BinaryWriter(File.Open(TacticPath4X5, FileMode.Open))
 
                 Dim i As Integer
                 For i = 0 To ListBox4321.Items.Count - 1
@@ -613,28 +501,27 @@ Partial Public Class Form1
 
                     Dim xb As Integer
 
-                    Dim nj As Integer
 
                     For xb = ListBox4321.SelectedIndex To ListBox4321.SelectedIndex
 
-                        Formationint4X5.BaseStream.Position = &H6B1 + (xb * 1)
+                        TacticWriter4X5.BaseStream.Position = &H6B1 + (xb * 1)
 
                         Dim bx As Byte
 
                         bx = CType(ListBox4321.Text, Byte)
 
-                        Formationint4X5.Write(bx)
+                        TacticWriter4X5.Write(bx)
 
                     Next
 
                 Next
-                Formationint4X5.Close()
+                TacticWriter4X5.Close()
 
             End If
 
             If ComboBoxTactics4.SelectedIndex = 5 Then
 
-                Formationint4X6 = New System.IO.BinaryWriter(File.Open(Formationinp4X6, FileMode.Open))
+                TacticWriter4X6 = New System.IO.BinaryWriter(File.Open(TacticPath4X6, FileMode.Open))
 
                 Dim i As Integer
                 For i = 0 To ListBox4123.Items.Count - 1
@@ -643,28 +530,27 @@ Partial Public Class Form1
 
                     Dim xH As Integer
 
-                    Dim nL As Integer
 
                     For xH = ListBox4123.SelectedIndex To ListBox4123.SelectedIndex
 
-                        Formationint4X6.BaseStream.Position = &H6B1 + (xH * 1)
+                        TacticWriter4X6.BaseStream.Position = &H6B1 + (xH * 1)
 
                         Dim by As Byte
 
                         by = CType(ListBox4123.Text, Byte)
 
-                        Formationint4X6.Write(by)
+                        TacticWriter4X6.Write(by)
 
                     Next
 
                 Next
-                Formationint4X6.Close()
+                TacticWriter4X6.Close()
 
             End If
 
             If ComboBoxTactics4.SelectedIndex = 6 Then
 
-                Formationint4X7 = New System.IO.BinaryWriter(File.Open(Formationinp4X7, FileMode.Open))
+                TacticWriter4X7 = New System.IO.BinaryWriter(File.Open(TacticPath4X7, FileMode.Open))
 
                 Dim i As Integer
                 For i = 0 To ListBox433.Items.Count - 1
@@ -673,28 +559,27 @@ Partial Public Class Form1
 
                     Dim xf As Integer
 
-                    Dim nE As Integer
 
                     For xf = ListBox433.SelectedIndex To ListBox433.SelectedIndex
 
-                        Formationint4X7.BaseStream.Position = &H6B1 + (xf * 1)
+                        TacticWriter4X7.BaseStream.Position = &H6B1 + (xf * 1)
 
                         Dim bz As Byte
 
                         bz = CType(ListBox433.Text, Byte)
 
-                        Formationint4X7.Write(bz)
+                        TacticWriter4X7.Write(bz)
 
                     Next
 
                 Next
-                Formationint4X7.Close()
+                TacticWriter4X7.Close()
 
             End If
 
             If ComboBoxTactics4.SelectedIndex = 7 Then
 
-                Formationint4X8 = New System.IO.BinaryWriter(File.Open(Formationinp4X8, FileMode.Open))
+                TacticWriter4X8 = New System.IO.BinaryWriter(File.Open(TacticPath4X8, FileMode.Open))
 
                 Dim i As Integer
                 For i = 0 To ListBox3232.Items.Count - 1
@@ -703,28 +588,27 @@ Partial Public Class Form1
 
                     Dim xShao As Integer
 
-                    Dim nVong As Integer
 
                     For xShao = ListBox3232.SelectedIndex To ListBox3232.SelectedIndex
 
-                        Formationint4X8.BaseStream.Position = &H6B1 + (xShao * 1)
+                        TacticWriter4X8.BaseStream.Position = &H6B1 + (xShao * 1)
 
                         Dim ca As Byte
 
                         ca = CType(ListBox3232.Text, Byte)
 
-                        Formationint4X8.Write(ca)
+                        TacticWriter4X8.Write(ca)
 
                     Next
 
                 Next
-                Formationint4X8.Close()
+                TacticWriter4X8.Close()
 
             End If
 
             If ComboBoxTactics4.SelectedIndex = 8 Then
 
-                Formationint4X9 = New System.IO.BinaryWriter(File.Open(Formationinp4X9, FileMode.Open))
+                TacticWriter4X9 = New System.IO.BinaryWriter(File.Open(TacticPath4X9, FileMode.Open))
 
                 Dim i As Integer
                 For i = 0 To ListBox3142.Items.Count - 1
@@ -733,28 +617,27 @@ Partial Public Class Form1
 
                     Dim xT As Integer
 
-                    Dim nM As Integer
 
                     For xT = ListBox3142.SelectedIndex To ListBox3142.SelectedIndex
 
-                        Formationint4X9.BaseStream.Position = &H6B1 + (xT * 1)
+                        TacticWriter4X9.BaseStream.Position = &H6B1 + (xT * 1)
 
                         Dim cb As Byte
 
                         cb = CType(ListBox3142.Text, Byte)
 
-                        Formationint4X9.Write(cb)
+                        TacticWriter4X9.Write(cb)
 
                     Next
 
                 Next
-                Formationint4X9.Close()
+                TacticWriter4X9.Close()
 
             End If
 
             If ComboBoxTactics4.SelectedIndex = 9 Then
 
-                Formationint4X10 = New System.IO.BinaryWriter(File.Open(Formationinp4X10, FileMode.Open))
+                TacticWriter4X10 = New System.IO.BinaryWriter(File.Open(TacticPath4X10, FileMode.Open))
 
                 Dim i As Integer
                 For i = 0 To ListBox3223.Items.Count - 1
@@ -763,28 +646,27 @@ Partial Public Class Form1
 
                     Dim xTS As Integer
 
-                    Dim nMT As Integer
 
                     For xTS = ListBox3223.SelectedIndex To ListBox3223.SelectedIndex
 
-                        Formationint4X10.BaseStream.Position = &H6B1 + (xTS * 1)
+                        TacticWriter4X10.BaseStream.Position = &H6B1 + (xTS * 1)
 
                         Dim cc As Byte
 
                         cc = CType(ListBox3223.Text, Byte)
 
-                        Formationint4X10.Write(cc)
+                        TacticWriter4X10.Write(cc)
 
                     Next
 
                 Next
-                Formationint4X10.Close()
+                TacticWriter4X10.Close()
 
             End If
 
             If ComboBoxTactics4.SelectedIndex = 10 Then
 
-                Formationint4X11 = New System.IO.BinaryWriter(File.Open(Formationinp4X11, FileMode.Open))
+                TacticWriter4X11 = New System.IO.BinaryWriter(File.Open(TacticPath4X11, FileMode.Open))
 
                 Dim i As Integer
                 For i = 0 To ListBox5221.Items.Count - 1
@@ -793,22 +675,21 @@ Partial Public Class Form1
 
                     Dim xB As Integer
 
-                    Dim nR As Integer
 
                     For xB = ListBox5221.SelectedIndex To ListBox5221.SelectedIndex
 
-                        Formationint4X11.BaseStream.Position = &H6B1 + (xB * 1)
+                        TacticWriter4X11.BaseStream.Position = &H6B1 + (xB * 1)
 
                         Dim cd As Byte
 
                         cd = CType(ListBox5221.Text, Byte)
 
-                        Formationint4X11.Write(cd)
+                        TacticWriter4X11.Write(cd)
 
                     Next
 
                 Next
-                Formationint4X11.Close()
+                TacticWriter4X11.Close()
 
             End If
 
