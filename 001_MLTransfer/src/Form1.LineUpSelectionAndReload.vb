@@ -290,12 +290,6 @@ Partial Public Class Form1
 
             Dim myPlayer As New Player(SinglePlayer)
             Dim myPlayerName As New PlayerName
-            Dim myBasicSettings As New BasicSettings
-            Dim myAbilities As New Abilities
-            Dim myPosition As New Position
-            Dim mySpecialAbilities As New SpecialAbilities
-            Dim myPhysiqueCollection As New Physique
-            Dim myMotion As New Motion
 
             oList.name = myPlayerName.Name
 
@@ -315,7 +309,6 @@ Partial Public Class Form1
 
         Next
 
-        Dim myMLPlayerFile() As Byte = File.ReadAllBytes(TextBoxPfad.Text & ".bak")
         For i = 0 To 452
             ReDim Teams(730)
             ' Team blocks are 730 bytes. Both combo boxes receive the same names in the same
@@ -336,7 +329,6 @@ Partial Public Class Form1
 
         Next
 
-        Dim myMCPlayerFile() As Byte = File.ReadAllBytes(TextBoxPfad.Text & ".bak")
         For i = 0 To 29
             ReDim Teams(730)
             Buffer.BlockCopy(myPESFile, (4729924 + (i * 730)), Teams, 0, 730)
@@ -356,7 +348,6 @@ Partial Public Class Form1
         Next
 
 
-        Dim myPlayerFile4763504() As Byte = File.ReadAllBytes(TextBoxPfad.Text & ".bak")
         For i = 0 To 0
             ReDim Teams(730)
             Buffer.BlockCopy(myPESFile, (4763504 + (i * 730)), Teams, 0, 730)
@@ -374,7 +365,6 @@ Partial Public Class Form1
             Max(Interlocked.Increment(i), i - 1)
         Next
 
-        Dim myMLXPlayerFile() As Byte = File.ReadAllBytes(TextBoxPfad.Text & ".bak")
         For i = 0 To 70
             ReDim Teams(730)
             Buffer.BlockCopy(myPESFile, (4775184 + (i * 730)), Teams, 0, 730)
@@ -394,7 +384,6 @@ Partial Public Class Form1
         Next
 
 
-        Dim myMLNCPlayerFile() As Byte = File.ReadAllBytes(TextBoxPfad.Text & ".bak")
         For i = 0 To 86
             ReDim Teams(730)
             ' The last team block ends at 4832124 + 87 * 730 = 4,895,634, the least backup size
@@ -537,7 +526,6 @@ Partial Public Class Form1
 
             Dim myPlayer As New Player(SinglePlayer)
             Dim myPlayerName As New PlayerName
-            Dim myPosition As New Position
 
             oListMLP.name = myPlayerName.Name
 

@@ -118,7 +118,6 @@ Partial Public Class Form1
 
     Dim L(33) As Object
 
-    Dim kk As Integer = 0
     L(0) = L1.Text
     L(1) = L2.Text
     L(2) = L3.Text

@@ -84,12 +84,6 @@ Partial Public Class Form1
                 Dim ListPlayer As New ListOfPlayers
                 Dim p2 As New PESLib.Player.Player(SinglePlayer)
                 Dim PlayerName As New PESLib.Player.PlayerName()
-                Dim PlayerSettings As New PESLib.Player.BasicSettings()
-                Dim Abilitys As New PESLib.Player.Abilities()
-                Dim Posi As New PESLib.Player.Position()
-                Dim SpeAbility As New PESLib.Player.SpecialAbilities()
-                Dim Physis As New PESLib.Player.Physique()
-                Dim Motio As New PESLib.Player.Motion()
 
                 ListPlayer.name = PlayerName.Name
                 'Spielerliste im Spielerfeld
@@ -414,7 +408,6 @@ Partial Public Class Form1
                 Dim mlListplayer As New ListOfPlayers
                 Dim Mlp1 As New PESLib.Player.Player(SinglePlayer)
                 Dim MLName As New PESLib.Player.PlayerName()
-                Dim MLPosition As New PESLib.Player.Position()
                 mlListplayer.name = MLName.Name
                 'Spielerliste im Spielerfeld
                 If MLName.Name = "" Then
@@ -662,12 +655,6 @@ Partial Public Class Form1
             Dim ListPlayer As New ListOfPlayers
             Dim p2 As New PESLib.Player.Player(SinglePlayer)
             Dim PlayerName As New PESLib.Player.PlayerName()
-            Dim PlayerSettings As New PESLib.Player.BasicSettings()
-            Dim Abilitys As New PESLib.Player.Abilities()
-            Dim Posi As New PESLib.Player.Position()
-            Dim SpeAbility As New PESLib.Player.SpecialAbilities()
-            Dim Physis As New PESLib.Player.Physique()
-            Dim Motio As New PESLib.Player.Motion()
 
             ListPlayer.name = PlayerName.Name
             'Spielerliste im Spielerfeld
