@@ -166,7 +166,7 @@ Partial Public Class Form1
         Player9.ImageLocation = Application.StartupPath + "\data\pic\point.png"
         Player10.ImageLocation = Application.StartupPath + "\data\pic\point.png"
         Player11.ImageLocation = Application.StartupPath + "\data\pic\point.png"
-        Dim x(12), y(12), px(12), py(12) As Object
+        Dim x(12), y(12) As Object
         Dim SenServ, SenVirt As String
         Dim SenX, SenY As Integer
         SenServ = ""

@@ -341,18 +341,18 @@ Partial Public Class Form1
             '***NumTeamTransfer***
             Dim AnzTeams As Integer
             Dim AlleTeams As Integer
-            Dim linda As Integer
+            Dim teamNo As Integer
             Dim pos As Integer
-            For linda = 0 To 104
-                pos = 4550248 + (linda * 2756)
+            For teamNo = 0 To 104
+                pos = 4550248 + (teamNo * 2756)
                 OriSpie.BaseStream.Position = pos
                 AlleTeams = OriSpie.ReadUInt16
                 ListBoxTeamID.Items.Add(AlleTeams)
-            Next linda
-            Dim linda1 As Integer
+            Next teamNo
+            Dim teamNo1 As Integer
             Dim pos1 As Integer
-            For linda1 = 0 To 0
-                pos1 = 4814824 + (linda1 * 2756)
+            For teamNo1 = 0 To 0
+                pos1 = 4814824 + (teamNo1 * 2756)
                 OriSpie.BaseStream.Position = pos1
                 AnzTeams = OriSpie.ReadUInt16
                 ListBoxTeamID.Items.Add(AnzTeams)
@@ -641,16 +641,16 @@ Partial Public Class Form1
         TextBoxSuche.Text = ""
         ListBoxPlayer.BeginUpdate()
         ListBoxPlayer.Items.Clear()
-        Dim market As Integer = 0
+        Dim playerNo As Integer = 0
 
         Dim BakFile As Byte()
         BakFile = File.ReadAllBytes(TextBoxPfad.Text & ".bak")
-        For market = 0 To 9255
+        For playerNo = 0 To 9255
             'Spieler
             SinglePlayer = New Byte(228) {}
-            ' The last pass, market = 9255, copies from 1082 + 2110140 = 2111222, so the .bak must
+            ' The last pass, playerNo = 9255, copies from 1082 + 2110140 = 2111222, so the .bak must
             ' be at least 2111450 bytes long, or BlockCopy throws.
-            Buffer.BlockCopy(BakFile, (1082 + market * 228), SinglePlayer, 0, 228)
+            Buffer.BlockCopy(BakFile, (1082 + playerNo * 228), SinglePlayer, 0, 228)
             'Spielerinfos auslesen
             Dim ListPlayer As New ListOfPlayers
             Dim p2 As New PESLib.Player.Player(SinglePlayer)
