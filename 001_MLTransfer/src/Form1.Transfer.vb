@@ -46,41 +46,41 @@ Partial Public Class Form1
     End Sub
 
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
-        Dim bw22 As New BinaryWriter(File.Open(TextBoxPfadML.Text & ".bak", FileMode.Open))
-        bw22.Close()
+        Dim BakWriter As New BinaryWriter(File.Open(TextBoxPfadML.Text & ".bak", FileMode.Open))
+        BakWriter.Close()
 
-        Dim bz11 As Byte() = File.ReadAllBytes(TextBoxPfadML.Text & ".bak")
-        _encrypt(bz11, bz11.Length)
-        File.WriteAllBytes(TextBoxPfadML.Text, bz11)
+        Dim TeamBytes As Byte() = File.ReadAllBytes(TextBoxPfadML.Text & ".bak")
+        _encrypt(TeamBytes, TeamBytes.Length)
+        File.WriteAllBytes(TextBoxPfadML.Text, TeamBytes)
         My.Computer.FileSystem.DeleteFile(TextBoxPfadML.Text & ".bak")
         My.Computer.FileSystem.DeleteFile(TextBoxPfad.Text & ".bak")
 
         'Tactics deleten
 
-        Dim skey0 As Boolean
-        skey0 = My.Computer.FileSystem.FileExists(Application.StartupPath & "\data\tactic1.txt")
-        If skey0 = True Then
+        Dim TacticExists As Boolean
+        TacticExists = My.Computer.FileSystem.FileExists(Application.StartupPath & "\data\tactic1.txt")
+        If TacticExists = True Then
 
             My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\data\tactic1.txt")
 
         End If
 
-        skey0 = My.Computer.FileSystem.FileExists(Application.StartupPath & "\data\tactic2.txt")
-        If skey0 = True Then
+        TacticExists = My.Computer.FileSystem.FileExists(Application.StartupPath & "\data\tactic2.txt")
+        If TacticExists = True Then
 
             My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\data\tactic2.txt")
 
         End If
 
-        skey0 = My.Computer.FileSystem.FileExists(Application.StartupPath & "\data\tactic3.txt")
-        If skey0 = True Then
+        TacticExists = My.Computer.FileSystem.FileExists(Application.StartupPath & "\data\tactic3.txt")
+        If TacticExists = True Then
 
             My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\data\tactic3.txt")
 
         End If
 
-        skey0 = My.Computer.FileSystem.FileExists(Application.StartupPath & "\data\tactic4.txt")
-        If skey0 = True Then
+        TacticExists = My.Computer.FileSystem.FileExists(Application.StartupPath & "\data\tactic4.txt")
+        If TacticExists = True Then
 
             My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\data\tactic4.txt")
 
@@ -128,11 +128,10 @@ Partial Public Class Form1
     End Sub
 
     Public Sub TabControl1_click(sender As Object, e As EventArgs) Handles TabControl1.Click
-        Dim t As Integer = 0
         Dim i As Integer
 
         ListBoxOffsetsUebertrag.Items.Clear()
-        For i = t To ListBoxMLPlayer.Items.Count - 1
+        For i = 0 To ListBoxMLPlayer.Items.Count - 1
             ListBoxMLPlayer.SetSelected(i, True)
             If ListBoxMLPlayer.Text <> "....." Then
                 ListBoxOffsetsUebertrag.Items.Add(ListBoxOffsetTransfer.Text)
