@@ -4,10 +4,8 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ' Fields
-    Private point As New System.Drawing.Point
     ' Drag anchors of the marker handlers: the grab point recorded on a hover move, read by the drag.
-    Private x, y, p, aj, r, al, xx, yy, MouseX, MouseY, initialX, initialY, ar As Integer
-    Private _ListOfLeagues As New List(Of ListOfPlayers)
+    Private x, y, grabX3, grabY3, grabX5, grabY5, xx, yy, MouseX, MouseY, initialX, initialY, grabY11 As Integer
     Private _ListOfPlayers As New List(Of ListOfPlayers)
 
     Public Sub New()

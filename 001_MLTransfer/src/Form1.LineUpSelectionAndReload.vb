@@ -7,9 +7,6 @@ Imports System.Threading
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private d As Single
-
-
     Private Sub ListViewPlayerFormation_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ListViewPlayerFormation.SelectedIndexChanged
 
         ' Each check runs in turn, so with several rows selected the highest selected index

@@ -17,16 +17,16 @@ Partial Public Class Form1
         If e.Button = Windows.Forms.MouseButtons.None Then
             'para evitar erros quando o botão é solto usamos a propriedade .Button
             x = e.X
-            ar = e.Y
+            grabY11 = e.Y
         Else
             ' After the marker shifts by e.X - x, the next event reports the cursor back near x
             ' inside it. Each event therefore adds only the motion since the previous one.
             Player11.Left = CSng(Player11.Left + (e.X - x))
-            Player11.Top = CSng(Player11.Top + (e.Y - ar))
+            Player11.Top = CSng(Player11.Top + (e.Y - grabY11))
             ' PP11 gets the same offset as Player11, so the two keep their spacing. The grid
             ' values below are taken from PP11.
             PP11.Left = CSng(PP11.Left + (e.X - x))
-            PP11.Top = CSng(PP11.Top + (e.Y - ar))
+            PP11.Top = CSng(PP11.Top + (e.Y - grabY11))
         End If
         ' Both readouts come from PP11's position within its parent, not from Player11. They must
         ' be written before the tables below, which read the position back from this label text

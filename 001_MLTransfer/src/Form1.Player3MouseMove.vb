@@ -15,23 +15,23 @@ Partial Public Class Form1
             ' anchor. These are control coordinates, not form coordinates. The anchor keeps
             ' updating on every hover move, so it ends up wherever the cursor was on the last move
             ' before a button went down.
-            p = e.X
-            aj = e.Y
+            grabX3 = e.X
+            grabY3 = e.Y
 
         Else
-            ' The anchor in p and aj is deliberately left unchanged during the drag. e.X and e.Y
+            ' The anchor in grabX3 and grabY3 is deliberately left unchanged during the drag. e.X and e.Y
             ' are relative to the marker, and after each step the marker has moved under the
             ' cursor, so the cursor sits at the anchor offset again and the next delta is only the
             ' new movement. Example: grabbed at (10, 8), the next event at (13, 8) moves Left by
             ' 3, and the event after that again reports about (10, 8) plus any further motion.
             ' Resetting the anchor here would make the marker lag behind the cursor or stop.
-            Player3.Left += e.X - p
-            Player3.Top += e.Y - aj
+            Player3.Left += e.X - grabX3
+            Player3.Top += e.Y - grabY3
             ' PP3 is shifted by the same delta so it keeps its fixed offset from Player3. Both
             ' pairs use the same e.X and e.Y, so the order of the four updates does not change the
             ' result.
-            PP3.Left += e.X - p
-            PP3.Top += e.Y - aj
+            PP3.Left += e.X - grabX3
+            PP3.Top += e.Y - grabY3
         End If
         ' The grid mapping below reads PP3's position, not Player3's, and reads it from these
         ' label texts. That means both labels must be written before the checks run. Location is

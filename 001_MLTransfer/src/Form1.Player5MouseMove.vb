@@ -14,26 +14,26 @@ Partial Public Class Form1
         ' The box is ticked on every move over the marker and is never cleared in this handler.
         ' Once the cursor has passed over the marker, the box stays ticked.
         CheckBoxP5.Checked = True
-        ' With no button held, the cursor position inside the marker is stored in r and al. These
+        ' With no button held, the cursor position inside the marker is stored in grabX5 and grabY5. These
         ' values are not updated while a button is down, so the marker keeps the same spot under
         ' the cursor for the whole drag.
         If e.Button = Windows.Forms.MouseButtons.None Then
-            ' r and al hold the grab point in the marker's own client coordinates. The else branch
+            ' grabX5 and grabY5 hold the grab point in the marker's own client coordinates. The else branch
             ' reads them on the next drag, so they must be set before any button goes down over
             ' the marker.
-            r = e.X
-            al = e.Y
+            grabX5 = e.X
+            grabY5 = e.Y
         Else
             ' e.X and e.Y are measured from Player5's own corner, and Player5 moves with each
             ' step. Adding the distance from the stored grab point puts that point back under the
-            ' cursor. Example: grabbed at r = 10, with the cursor now at e.X = 13, Left grows by 3
+            ' cursor. Example: grabbed at grabX5 = 10, with the cursor now at e.X = 13, Left grows by 3
             ' and the next event reports e.X = 10 again.
-            Player5.Left += (e.X - r)
-            Player5.Top += (e.Y - al)
+            Player5.Left += (e.X - grabX5)
+            Player5.Top += (e.Y - grabY5)
             ' PP5 is moved by the same amounts as Player5, so the two keep their distance from
             ' each other. The grid values below are read from PP5, not from Player5.
-            PP5.Left += (e.X - r)
-            PP5.Top += (e.Y - al)
+            PP5.Left += (e.X - grabX5)
+            PP5.Top += (e.Y - grabY5)
         End If
         ' The label shows PP5's position, not Player5's. The integer is turned into Text by
         ' implicit conversion, giving plain decimal digits with no leading zeros, sign padding or
